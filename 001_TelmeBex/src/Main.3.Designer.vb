@@ -1,0 +1,57 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbF08Group As System.Windows.Forms.CheckBox
+    Friend WithEvents cbF07Group As System.Windows.Forms.CheckBox
+    Friend WithEvents cbF06Group As System.Windows.Forms.CheckBox
+    Friend WithEvents cbF05Group As System.Windows.Forms.CheckBox
+    Friend WithEvents cbF04Group As System.Windows.Forms.CheckBox
+    Friend WithEvents cbF03Group As System.Windows.Forms.CheckBox
+    Friend WithEvents cbF02Group As System.Windows.Forms.CheckBox
+    Friend WithEvents mtbF16Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbF15Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbF14Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbF13Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbF12Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbF11Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbF10Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents cbF16Group As System.Windows.Forms.CheckBox
+    Friend WithEvents cbF15Group As System.Windows.Forms.CheckBox
+    Friend WithEvents cbF14Group As System.Windows.Forms.CheckBox
+    Friend WithEvents cbF13Group As System.Windows.Forms.CheckBox
+    Friend WithEvents cbF12Group As System.Windows.Forms.CheckBox
+    Friend WithEvents cbF11Group As System.Windows.Forms.CheckBox
+    Friend WithEvents cbF10Group As System.Windows.Forms.CheckBox
+    Friend WithEvents lbGroupMode2 As System.Windows.Forms.Label
+    Friend WithEvents lbGroupNr2 As System.Windows.Forms.Label
+    Friend WithEvents cbF09Group As System.Windows.Forms.CheckBox
+    Friend WithEvents mtbF09Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbF08Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbF07Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbF06Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbF05Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbF04Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbF03Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbF02Group As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbPara5 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbPara4 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbPara3 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbPara2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbPara1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents lbParamaterSetNr As System.Windows.Forms.Label
+    Friend WithEvents lbButton2 As System.Windows.Forms.Label
+    Friend WithEvents lbButton1 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents lbButton5 As System.Windows.Forms.Label
+    Friend WithEvents lbButton4 As System.Windows.Forms.Label
+    Friend WithEvents lbButton3 As System.Windows.Forms.Label
+    Friend WithEvents lbGroupNr2_1 As System.Windows.Forms.Label
+    Friend WithEvents lbGroupNr1_1 As System.Windows.Forms.Label
+    Friend WithEvents gbFader As System.Windows.Forms.GroupBox
+    Friend WithEvents gbButton As System.Windows.Forms.GroupBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents lbGainName2 As System.Windows.Forms.Label
+    Friend WithEvents lbGainName1 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,57 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbIPDSPNew As System.Windows.Forms.Label
+    Friend WithEvents gbSetIP As System.Windows.Forms.GroupBox
+    Friend WithEvents mtbIPQualalio As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lbIPQualalio As System.Windows.Forms.Label
+    Friend WithEvents lbNexiaInfo2 As System.Windows.Forms.Label
+    Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents btnGetSettings As System.Windows.Forms.Button
+    Friend WithEvents gbSetxPicoIP As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSetxPicoIP As System.Windows.Forms.Button
+    Friend WithEvents mtbIPxPicoNew As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lbIPxPicoNew As System.Windows.Forms.Label
+    Friend WithEvents gbFindQualalio As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSearchQualalio As System.Windows.Forms.Button
+    Friend WithEvents lbQUALALIO As System.Windows.Forms.ListBox
+    Friend WithEvents btnSendSettings As System.Windows.Forms.Button
+    Friend WithEvents BWClientSend As System.ComponentModel.BackgroundWorker
+    Friend WithEvents SSBottom As System.Windows.Forms.StatusStrip
+    Friend WithEvents pbProgressBar As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents gbGetIPDSP As System.Windows.Forms.GroupBox
+    Friend WithEvents tbIPDSPSet As System.Windows.Forms.TextBox
+    Friend WithEvents btnGetDSPIP As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents btnConnect As System.Windows.Forms.Button
+    Friend WithEvents btnDisconnect As System.Windows.Forms.Button
+    Friend WithEvents lbDisconnectInfo1 As System.Windows.Forms.Label
+    Friend WithEvents btnIdentify As System.Windows.Forms.Button
+    Friend WithEvents gbDSP As System.Windows.Forms.GroupBox
+    Friend WithEvents MaskedTextBox1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lbDisconnectInfo2 As System.Windows.Forms.Label
+    Friend WithEvents TimerConnect As System.Windows.Forms.Timer
+    Friend WithEvents BWDisconnect As System.ComponentModel.BackgroundWorker
+    Friend WithEvents TimerDisconnect As System.Windows.Forms.Timer
+    Friend WithEvents gbFWVersion As System.Windows.Forms.GroupBox
+    Friend WithEvents btnGetFWVersion As System.Windows.Forms.Button
+    Friend WithEvents lbFWVersion As System.Windows.Forms.Label
+    Friend WithEvents gbNetworkAdapter As System.Windows.Forms.GroupBox
+    Friend WithEvents lbNetworkAdapter As System.Windows.Forms.ListBox
+    Friend WithEvents TimerIdentify As System.Windows.Forms.Timer
+    Friend WithEvents BWIdentify As System.ComponentModel.BackgroundWorker
+    Friend WithEvents tbFWVersion As System.Windows.Forms.TextBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents WieLange As System.Windows.Forms.Timer
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents BWGetIPDSP As System.ComponentModel.BackgroundWorker
+    Friend WithEvents Timer3 As System.Windows.Forms.Timer
+End Class
