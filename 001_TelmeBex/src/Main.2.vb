@@ -111,6 +111,7 @@ Partial Public Class Main
         For i = 0 To 7
             StringToSearch = "FBM" & (i + 1) & "="
             PositionZeichenKette = InStr(Settings, StringToSearch)
+            FaderMode(i) = Settings.Substring(PositionZeichenKette + 4, 2)
             FaderMode(i) = Replace(FaderMode(i), " ", "")
             FaderMode(i) = Replace(FaderMode(i), Chr(10), "")
             FaderMode(i) = Replace(FaderMode(i), Chr(13), "")
@@ -159,62 +160,6 @@ Partial Public Class Main
         Call AppendMaskedTextBoxes(mtbPara4, Button(3))
         Return True
     End Function
-
-    Private Sub AppendTextBoxes(ByVal TB As TextBox, ByVal txt As String)
-
-        If TB.InvokeRequired Then
-
-            ' Invoke re-enters this method on the UI thread, where InvokeRequired is False. The
-            ' worker threads must set controls only through these helpers.
-            TB.Invoke(New AppendTextBoxDelegate(AddressOf AppendTextBoxes), New Object() {TB, txt})
-
-        Else
-
-            TB.Text = txt
-
-        End If
-
-    End Sub
-
-    Private Sub AppendRichTextBoxes(ByVal TB As RichTextBox, ByVal txt As String)
-        If TB.InvokeRequired Then
-            TB.Invoke(New AppendRichTextBoxDelegate(AddressOf AppendRichTextBoxes), New Object() {TB, txt})
-        Else
-            ' The new text is RichTextBox1's current text plus txt, so the log grows with every
-            ' reply.
-            TB.Text = RichTextBox1.Text + txt
-        End If
-    End Sub
-
-    Private Sub AppendComboBoxes(ByVal TB As ComboBox, ByVal Nr As Integer)
-
-        If TB.InvokeRequired Then
-
-            TB.Invoke(New AppendComboBoxDelegate(AddressOf AppendComboBoxes), New Object() {TB, Nr})
-
-        Else
-
-            TB.SelectedIndex = Nr
-
-        End If
-
-    End Sub
-
-    Private Sub AppendMaskedTextBoxes(ByVal MTB As MaskedTextBox, ByVal txt As String)
-        If MTB.InvokeRequired Then
-            MTB.Invoke(New AppendMaskedTextBoxDelegate(AddressOf AppendMaskedTextBoxes), New Object() {MTB, txt})
-        Else
-            MTB.Text = txt
-        End If
-    End Sub
-
-    Private Sub AppendCheckBoxes(ByVal CB As CheckBox, ByVal Checked As Boolean)
-        If CB.InvokeRequired Then
-            CB.Invoke(New AppendCheckBoxDelegate(AddressOf AppendCheckBoxes), New Object() {CB, Checked})
-        Else
-            CB.Checked = Checked
-        End If
-    End Sub
 
     ''' <summary>
     ''' Maps "0" to "8" to the combo index. Any other string leaves Nr at 0, so the first entry is
@@ -339,14 +284,15 @@ Partial Public Class Main
         IP_UDP(1) = ""
         lbQUALALIO.Items.Clear()
         AvailableData = client.Available
-        ' client.Available is the byte count waiting, and the count assumes one 4-byte datagram
-        ' plus 30 bytes per unit reply. For example, 4 + 2 × 30 = 64 bytes gives Counter 2, so the
-        ' loop reads three datagrams (i = 0 to 2). "/" yields a Double, which is rounded to an
-        ' Integer on assignment.
-        Dim Counter As Integer = (AvailableData - 4) / 30
+        ' The first datagram is the tool's own 4-byte request, then one 30-byte reply per unit.
+        ' client.Available gives the total bytes waiting on Windows but only the next datagram's
+        ' size on Linux, so datagrams are read and counted until none is left. Counter ends as the
+        ' index of the last one.
+        Dim Counter As Integer = -1
 
         While AvailableData > 0
-            For i = 0 To Counter
+                Counter = Counter + 1
+                i = Counter
                 Data = client.Receive(receivePoint)
                 ' Skip is False only for the first datagram, so its MAC is never read. Unit
                 ' entries start at index 1, which is why the list below runs from 1 to Counter.
@@ -380,7 +326,6 @@ Partial Public Class Main
                 End While
                 AvailableData = client.Available
                 Skip = True
-            Next
         End While
         For i = 1 To Counter
             DeviceList = DeviceList & IP_UDP(i) & "MAC: 0" & MAC_UDP(i) & vbCr

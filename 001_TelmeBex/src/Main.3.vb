@@ -469,6 +469,9 @@ Partial Public Class Main
         '#####################################################################################
         ' Open Setup Mode
         '#####################################################################################
+        ' The panel's DSP address before Connect, which Disconnect points it back at.
+        getDSPIP()
+        IPDSPSetold = IPDSPSet
         IPDSP = IP
         TCPPort = "10007"
 

@@ -185,18 +185,15 @@ Partial Public Class Main
         IP_UDP(1) = ""
         lbQUALALIO.Items.Clear()
         Anzahl = client.Available 'Anzahl = MaxAnzahldata (in Byte)
-        ' VB "/" divides as Double and the result rounds to Integer. The 4 subtracted matches the
-        ' pairing message length and each reply is counted as 30 bytes, e.g. Available = 64 gives
-        ' (64 - 4) / 30 = 2. The count is read once, after the 250 ms wait, so later replies do
-        ' not raise it.
-        Dim XPicoDeviceNumber As Integer = (Anzahl - 4) / 30
-        ' Capping by both upper bounds keeps IP_UDP(i) and MAC_UDP(i) in range for every i the
-        ' loop reaches.
-        XPicoDeviceNumber = Math.Min(XPicoDeviceNumber, Math.Min(IP_UDP.GetUpperBound(0), MAC_UDP.GetUpperBound(0)))
-        ' Available is read again at the end of each pass; if more data is waiting, another pass
-        ' starts at index 0 and overwrites the earlier entries.
+        ' The first datagram is the tool's own pairing message, then one 30-byte reply per
+        ' controller. Available gives the total bytes waiting on Windows but only the next
+        ' datagram's size on Linux, so datagrams are read and counted until none is left;
+        ' XPicoDeviceNumber ends as the index of the last one. Capping it by both upper bounds keeps
+        ' IP_UDP(i) and MAC_UDP(i) in range.
+        Dim XPicoDeviceNumber As Integer = -1
         While Anzahl > 0
-            For i = 0 To XPicoDeviceNumber
+                XPicoDeviceNumber = Math.Min(XPicoDeviceNumber + 1, Math.Min(IP_UDP.GetUpperBound(0), MAC_UDP.GetUpperBound(0)))
+                i = XPicoDeviceNumber
                 ' Receive blocks until a datagram arrives and writes the sender's endpoint into
                 ' receivePoint. That endpoint is the source of the IP shown in the list.
                 bytes = client.Receive(receivePoint)
@@ -254,7 +251,6 @@ Partial Public Class Main
                 ' Set only after the first datagram, so slot 0 never gets a MAC. The listing below
                 ' starts at index 1.
                 FirstMAContPacket = True
-            Next
         End While
 
         For i = 1 To XPicoDeviceNumber

@@ -506,6 +506,9 @@ Partial Public Class Main
 
         'Setup
         tcpHostname = Dns.GetHostName()
+        ' The panel's DSP address before Connect, which Disconnect points it back at.
+        getDSPIP()
+        IPDSPSetold = IPDSPSet
         IPDSP = IP
         TCPPort = "10007"
 

@@ -1,0 +1,45 @@
+Imports System.IO
+
+'Starts the panel stand-in (stubs/PanelStandIn) on the device side of the test network that
+'stubs/testnet.sh makes; the tests themselves run on the PC side.
+Public Class Panels
+    Implements IDisposable
+
+    Private ReadOnly StandIn As Process
+    Public ReadOnly Log As New Text.StringBuilder
+
+    Public Sub New(ByVal ParamArray Devices() As String)
+        For Each Device As String In Devices
+            Ip("-n dev addr replace " & Device.Split("@"c)(1) & "/24 dev vdev")
+        Next
+        Dim Program As String = Path.Combine(Path.GetDirectoryName(GetType(Panels).Assembly.Location), "../../../../stubs/PanelStandIn/bin/Debug/PanelStandIn.exe")
+        StandIn = Process.Start(New ProcessStartInfo("ip", "netns exec dev mono """ & Program & """ --dsp=10.77.0.50:10055 " & String.Join(" ", Devices)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        AddHandler StandIn.OutputDataReceived, Sub(s, e)
+                                                   SyncLock Log
+                                                       Log.AppendLine(e.Data)
+                                                   End SyncLock
+                                               End Sub
+        StandIn.BeginOutputReadLine()
+        WaitFor(Function() Saw("Panels ready"), 20)
+    End Sub
+
+    'Whether the stand-in has printed the text.
+    Public Function Saw(ByVal Text As String) As Boolean
+        SyncLock Log
+            Return Log.ToString.Contains(Text)
+        End SyncLock
+    End Function
+
+    Public Shared Sub Ip(ByVal Arguments As String)
+        Using Tool As Process = Process.Start(New ProcessStartInfo("ip", Arguments) With {.UseShellExecute = False})
+            Tool.WaitForExit()
+        End Using
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not StandIn.HasExited Then StandIn.Kill()
+        StandIn.WaitForExit()
+        Ip("-n dev addr flush dev vdev")
+    End Sub
+
+End Class
