@@ -15,16 +15,6 @@ Public Module Ui
         Return Condition()
     End Function
 
-    'Pumps the message queue for the given time.
-    Public Sub Pump(ByVal Milliseconds As Integer)
-        WaitFor(Function() False, 0)
-        Dim Deadline As Date = Date.Now.AddMilliseconds(Milliseconds)
-        While Date.Now < Deadline
-            Application.DoEvents()
-            Thread.Sleep(20)
-        End While
-    End Sub
-
     'Runs the action and closes every message box that it, or what it starts, shows; returns the
     'texts of the boxes, title and message joined by "|", in the order they showed.
     Public Function AnswerMessageBoxes(ByVal Action As Action) As List(Of String)
@@ -47,10 +37,9 @@ Public Module Ui
         Return Seen
     End Function
 
-    'Calls a handler or method of the form by name, as the program's own events do.
+    'Calls a method of the form that the tests cannot reach otherwise, by name.
     Public Function Run(ByVal Target As Object, ByVal Name As String, ParamArray Args() As Object) As Object
         Dim Method = Target.GetType.GetMethod(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
-        If Args.Length = 0 AndAlso Method.GetParameters.Length = 2 Then Args = {Target, EventArgs.Empty}
         Return Method.Invoke(Target, Args)
     End Function
 
