@@ -252,6 +252,93 @@ Partial Public Class Main
         BWClient.RunWorkerAsync()
     End Sub
 
+    Private Sub BWClient_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BWClient.DoWork
+#Region "Declarations"
+        Dim Connection As TcpClient
+        Dim ReceivedChars As Integer
+        Dim Buffer As Byte()
+        Dim HostName As String
+        Dim HostAdress As System.Net.IPAddress
+        Dim Reply As String
+        Dim ClientIP As String
+        Dim ClientRemoteEndpoint As String
+        Dim FoundQualalio As Boolean
+        Dim PositionOctet As Integer
+        Dim ServerPort As Integer
+        Dim MesgByte() As Byte
+#End Region
+#Region "Initialisation"
+        ServerPort = 10007
+        ReDim Buffer(99999)
+        Reply = Nothing
+        HostName = System.Net.Dns.GetHostName           ''Get host name
+        HostAdress = System.Net.IPAddress.Parse(IP)
+#End Region
+        Do
+            TcpListener23.Start()                   'Initialisiert den Listener
+            Connection = TcpListener23.AcceptTcpClient()   'Annehmen von neuem Clienten bei Listener
+            Dim sockStream As NetworkStream = Connection.GetStream()   'Datenstream holen
+            sockStream.Flush()
+            If Connection.Connected Then            'Nur wenn der Clienten oder irgend wer Verbindung zum Server herstellt!!
+                ClientIP = ""
+                ClientRemoteEndpoint = Connection.Client.RemoteEndPoint.ToString
+                PositionOctet = InStr(ClientRemoteEndpoint, ":")
+                ClientIP = ClientRemoteEndpoint.Substring(0, PositionOctet - 1)
+                ' IPQualalio comes from the selected list entry with its padding spaces removed. A
+                ' connection from any other address is rejected below.
+                If IPQualalio = ClientIP Then
+                    Try
+                        MesgByte = Encoding.ASCII.GetBytes(GetAll)
+                        sockStream.Write(MesgByte, 0, MesgByte.Length)
+                        ' The single Read returns only what has arrived, so the 500 ms pause gives
+                        ' the reply time to come in first.
+                        Thread.Sleep(500)
+                        Reply = Nothing
+                        ReceivedChars = sockStream.Read(Buffer, 0, Buffer.Length)
+                        For ReceivedChars = 0 To 99999
+                            ' Bytes 0, 1, 3, 251 and 255 become spaces so the reply can be shown
+                            ' and searched as text. The parser strips spaces from each value
+                            ' afterwards.
+                            If Buffer(ReceivedChars) = 0 Or Buffer(ReceivedChars) = 1 Or Buffer(ReceivedChars) = 3 Or Buffer(ReceivedChars) = 255 Or Buffer(ReceivedChars) = 251 Then
+                                Buffer(ReceivedChars) = 32
+                            End If
+
+                        Next
+
+                        Reply = Encoding.ASCII.GetString(Buffer, 0, ReceivedChars)
+                        AppendRichTextBoxes(RichTextBox1, Reply)
+                        Connection.Close()
+                        ' CancelAsync only sets a request flag; this method still has to return by
+                        ' itself.
+                        BWClient.CancelAsync()
+                        ' False means it was no settings reply. Finally then stops the listener and
+                        ' the Do loop starts it again to wait for the next connection.
+                        FoundQualalio = SettingAuswerten(Reply)
+                        If FoundQualalio Then
+                            Return
+                        End If
+                    Catch SocketExceptionError As SocketException
+                        BWClient.CancelAsync()
+                        ActivateButtons()
+                        Return
+                    Finally
+                        TcpListener23.Stop()
+                        BWClient.CancelAsync()
+                        Connection.Close()
+                    End Try
+                Else
+                    MsgBox("The wrong " & DeviceName & " is connected! Please reconfigure the " & DeviceName & " with the IP " & ClientIP & "! Always click on disconnect before removing the " & DeviceName & "!", MsgBoxStyle.Critical, "Wrong " & DeviceName & " connected!")
+                    TcpListener23.Stop()
+                    BWClient.CancelAsync()
+                    Connection.Close()
+                    Return
+                End If
+            Else
+                Return
+            End If
+        Loop
+    End Sub
+
     Private Sub BWGetIPDSP_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWGetIPDSP.DoWork
         getDSPIP()
     End Sub

@@ -3,6 +3,9 @@ Imports System.Globalization
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
+    'The device name in the shared Get Settings worker's messages.
+    Dim DeviceName As String = "QUALALIO"
+
     Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'adjust to lowest screen resolution

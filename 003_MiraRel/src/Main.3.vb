@@ -444,6 +444,7 @@ Partial Public Class Main
         btnIdentify.Enabled = False
         '-----------------------------------------------------------------------------------------
         Timer1.Enabled = True
+        ReadSettingsFromForm()
 
         If cbSOMEOmode.Checked = True Then
 

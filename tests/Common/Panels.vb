@@ -36,6 +36,16 @@ Public Class Panels
         End Using
     End Sub
 
+    'Gives the PC side a second adapter, vpc2 (10.78.0.1), as stubs/testnet.sh --second-adapter does;
+    '"link del vpc2" removes it.
+    Public Shared Sub AddSecondAdapter()
+        Ip("link add vpc2 type veth peer name vpc3")
+        Ip("addr add 10.78.0.1/24 dev vpc2")
+        Ip("link set vpc2 up")
+        Ip("link set vpc3 up")
+        Threading.Thread.Sleep(1000)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not StandIn.HasExited Then StandIn.Kill()
         StandIn.WaitForExit()

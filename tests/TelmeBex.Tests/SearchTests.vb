@@ -61,11 +61,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub TwoAdaptersAskForOne()
-        Panels.Ip("link add vpc2 type veth peer name vpc3")
-        Panels.Ip("addr add 10.78.0.1/24 dev vpc2")
-        Panels.Ip("link set vpc2 up")
-        Panels.Ip("link set vpc3 up")
-        Threading.Thread.Sleep(1000)
+        Panels.AddSecondAdapter()
         Try
             Using Tool As New Main
                 Dim Boxes = AnswerMessageBoxes(Sub() Tool.Show())
