@@ -207,6 +207,13 @@ Partial Public Class Main
                 Counter = Counter + 1
                 i = Counter
                 Data = client.Receive(receivePoint)
+                ' Bound to one adapter's address (Multinetwork), the socket gets no copy of the tool's
+                ' own broadcast on Linux, so the first datagram may already be a reply.
+                If Not Skip AndAlso Data.Length >= 30 Then
+                    Counter = Counter + 1
+                    i = Counter
+                    Skip = True
+                End If
                 ' Skip is False only for the first datagram, so its MAC is never read. Unit
                 ' entries start at index 1, which is why the list below runs from 1 to Counter.
                 If Skip Then

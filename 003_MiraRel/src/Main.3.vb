@@ -197,6 +197,13 @@ Partial Public Class Main
                 ' Receive blocks until a datagram arrives and writes the sender's endpoint into
                 ' receivePoint. That endpoint is the source of the IP shown in the list.
                 bytes = client.Receive(receivePoint)
+                ' Bound to one adapter's address (Multinetwork), the socket gets no copy of the tool's
+                ' own broadcast on Linux, so the first datagram may already be a reply.
+                If FirstMAContPacket = False AndAlso bytes.Length >= 30 Then
+                    XPicoDeviceNumber = XPicoDeviceNumber + 1
+                    i = XPicoDeviceNumber
+                    FirstMAContPacket = True
+                End If
                 'reads the IP of the incoming packet from cn
 
                 'MAC address = byte 24 to byte 29

@@ -91,16 +91,18 @@ Public Class ElrinixTests
     End Sub
 
     <Fact>
-    Public Sub TwoAdaptersAskForOneAndRefreshListsThemAgain()
+    Public Sub TwoAdaptersAskForOneRefreshListsThemAgainAndTheSearchUsesIt()
         Panels.AddSecondAdapter()
         Try
-            Using Tool As New Main
+            Using Devices As New Panels("elrinix@10.77.0.4"), Tool As New Main
                 Assert.Equal("Choose your Network adapter|OK", AnswerMessageBoxes(Sub() Tool.Show()).Single)
                 Assert.Equal(2, Tool.lbNetworkAdapter.Items.Count)
                 Assert.True(Tool.gbNetworkSetup.Visible And Tool.btnRefreshNetwork.Visible)
                 Panels.Ip("link set vpc2 down")
                 Tool.btnRefreshNetwork.PerformClick()
                 Assert.StartsWith("10.77.0.1 ", Tool.lbNetworkAdapter.Items.Cast(Of String).Single)
+                Assert.Empty(AnswerMessageBoxes(Sub() Tool.btnSearchQualalio.PerformClick()))
+                Assert.StartsWith("10.77.0.4 ", Tool.lbQUALALIO.Items.Cast(Of String).Single)
             End Using
         Finally
             Panels.Ip("link del vpc2")

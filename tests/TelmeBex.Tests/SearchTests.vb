@@ -60,15 +60,18 @@ Public Class SearchTests
     End Sub
 
     <Fact>
-    Public Sub TwoAdaptersAskForOne()
+    Public Sub TwoAdaptersAskForOneAndTheSearchUsesIt()
         Panels.AddSecondAdapter()
         Try
-            Using Tool As New Main
+            Using Devices As New Panels("zenrodex@10.77.0.2"), Tool As New Main
                 Dim Boxes = AnswerMessageBoxes(Sub() Tool.Show())
                 Assert.Equal(2, Tool.lbNetworkAdapter.Items.Count)
                 Assert.Equal("Choose your Network adapter|OK", Boxes.Single)
                 Assert.True(Tool.gbNetworkSetup.Visible And Tool.gbNetworkAdapter.Visible)
                 Assert.False(Tool.gbQUALALIOSetup.Visible)
+                Tool.lbNetworkAdapter.SelectedIndex = Tool.lbNetworkAdapter.FindString("10.77.0.1 ")
+                Assert.Empty(AnswerMessageBoxes(Sub() Tool.btnSearchQualalio.PerformClick()))
+                Assert.StartsWith("10.77.0.2 ", Tool.lbQUALALIO.Items.Cast(Of String).Single)
             End Using
         Finally
             Panels.Ip("link del vpc2")
