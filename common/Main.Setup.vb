@@ -349,15 +349,16 @@ Partial Public Class Main
         pbProgressBar.Value = 0
     End Sub
 
+    'The address and port are read here, on the UI thread, for the worker to type in.
     Private Sub btnSetIPDSPnew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSetIPDSPnew.Click
         DeactivateButtons()
+        IPDSP = mtbIPDSPNew.Text
+        TCPPort = cbTCPDSP.Text
         Timer3.Enabled = True
         BWSetDSPIP.RunWorkerAsync()
     End Sub
 
     Private Sub BWSetDSPIP_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWSetDSPIP.DoWork
-        IPDSP = mtbIPDSPNew.Text
-        TCPPort = cbTCPDSP.Text
         success = setnewDSPIP()
         tnSocket.Close()
     End Sub
