@@ -265,8 +265,6 @@ Partial Public Class Main
         btnConnect.Enabled = False
         btnIdentify.Enabled = False
 
-        ' The listener on port 10007 is started before the range check, so it is already running
-        ' whichever way the check goes.
         If Multinetwork = True Then
             localAddr = System.Net.IPAddress.Parse(IP)
             TcpListener23 = New System.Net.Sockets.TcpListener(localAddr, 10007)
@@ -331,6 +329,7 @@ Partial Public Class Main
         End If
 
         If WrongAdapater Then
+            TcpListener23.Stop()
 
             If Multinetwork Then
 

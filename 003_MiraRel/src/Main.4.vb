@@ -379,6 +379,7 @@ Partial Public Class Main
 
 
         If WrongAdapater = True Then
+            TcpListener23.Stop()
             If Multinetwork = True Then
                 MsgBox("The selected ELRINIX is either in the wrong IP-range or you've selected the wrong Network adapter on the Network setup page.", MsgBoxStyle.Critical, "Wrong IP-range!")
             Else

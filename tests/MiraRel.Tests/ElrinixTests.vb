@@ -13,6 +13,11 @@ Public Class ElrinixTests
     Public Sub ConnectGetSendIdentifyFirmwareAndDisconnect()
         Using Devices As New Panels("elrinix@10.77.0.4"), Tool As New Main
             Search(Tool)
+            ' A panel in another range is refused, and the panel in range then connects.
+            Tool.lbQUALALIO.Items.Add("10.99.0.4        MAC: 02:00:00:63:00:04")
+            Tool.lbQUALALIO.SelectedIndex = 1
+            Assert.Equal("Wrong IP-range!|OK", AnswerMessageBoxes(Sub() Tool.btnConnect.PerformClick()).Single)
+            Tool.lbQUALALIO.SelectedIndex = 0
             Assert.Empty(AnswerMessageBoxes(Sub()
                                                 Tool.btnConnect.PerformClick()
                                                 Assert.True(WaitFor(Function() Tool.btnDisconnect.Enabled, 60), "Connect")

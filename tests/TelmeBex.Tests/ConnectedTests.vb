@@ -10,6 +10,11 @@ Public Class ConnectedTests
             Tool.Show()
             AnswerMessageBoxes(Sub() Tool.btnSearchQualalio.PerformClick())
 
+            ' A panel in another range is refused, and the panel in range then connects.
+            Tool.lbQUALALIO.Items.Add("10.99.0.2        MAC: 02:00:00:63:00:02")
+            Tool.lbQUALALIO.SelectedIndex = 1
+            Assert.Equal("Wrong IP-range!|OK", AnswerMessageBoxes(Sub() Tool.btnConnect.PerformClick()).Single)
+            Tool.lbQUALALIO.SelectedIndex = 0
             Tool.btnConnect.PerformClick()
             Assert.True(WaitFor(Function() Tool.btnDisconnect.Enabled, 60), "Connect")
             Assert.True(Tool.gbQUALALIOSetup.Visible And Tool.gbFWVersion.Visible)
@@ -41,19 +46,6 @@ Public Class ConnectedTests
             Assert.True(WaitFor(Function() Tool.btnConnect.Enabled, 60), "Disconnect")
             Assert.True(Devices.Saw("command &set0:"))
             Assert.EndsWith("stored Remote IP 10.77.0.50 and Remote Port 10055", Devices.Log.ToString.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Last(Function(l) l.Contains("stored")).TrimEnd)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub PanelInAnotherRangeIsRefused()
-        Using Tool As New Main
-            Tool.Show()
-            Tool.lbQUALALIO.Items.Add("10.99.0.2        MAC: 02:00:00:63:00:02")
-            Tool.lbQUALALIO.SelectedIndex = 0
-            Assert.Equal("Wrong IP-range!|OK", AnswerMessageBoxes(Sub() Tool.btnConnect.PerformClick()).Single)
-            Assert.True(Tool.btnConnect.Enabled)
-            ' The tool starts its listener before the check and leaves it; this frees the port for the next test.
-            CType(Tool.GetType.GetField("TcpListener23", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Tool), Net.Sockets.TcpListener).Stop()
         End Using
     End Sub
 
