@@ -403,6 +403,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub btnSendSettings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSendSettings.Click
+        ReadSettingsFromForm()
         DeactivateButtons()
         btnConnect.Enabled = False
         btnDisconnect.Enabled = False

@@ -52,4 +52,15 @@ Partial Public Class Main
         QUALALIONr = QUALALIONrCmd & cbARVIGOmotoNr.SelectedIndex & "]"
     End Sub
 
+    'What Send Settings sends: the Group Mode boxes, the button numbers and the ZenroDex number on the form.
+    Private Sub ReadSettingsFromForm()
+        For n As Integer = 1 To 8
+            FaderMode(n - 1) = If(CType(Controls.Find("cbF0" & n & "Group", True)(0), CheckBox).Checked, "1", "0")
+        Next
+        For n As Integer = 1 To 4
+            Button(n - 1) = Trim(Controls.Find("mtbPara" & n, True)(0).Text)
+        Next
+        cbARVIGOmotoNr_SelectedIndexChanged(cbARVIGOmotoNr, EventArgs.Empty)
+    End Sub
+
 End Class

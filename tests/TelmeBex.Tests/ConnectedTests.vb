@@ -35,6 +35,17 @@ Public Class ConnectedTests
             Tool.btnGetSettings.PerformClick()
             Assert.True(WaitFor(Function() Tool.cbARVIGOmotoNr.SelectedIndex = 5 And Not Tool.Timer2.Enabled), "Get Settings after Send")
 
+            ' A second Get leaves the number's index as it was; Send still sends it, with the form's values.
+            Tool.btnGetSettings.PerformClick()
+            Assert.True(WaitFor(Function() Not Tool.Timer2.Enabled), "Second Get Settings")
+            Tool.mtbPara1.Text = "07"
+            Tool.cbF03Group.Checked = False
+            Dim Sent As Integer = Devices.Log.Length
+            Tool.btnSendSettings.PerformClick()
+            Assert.True(WaitFor(Function() Not Tool.Timer1.Enabled, 60), "Send Settings after a second Get")
+            Dim SecondSend As String = Devices.Log.ToString.Substring(Sent)
+            Assert.True(SecondSend.Contains("command !B1=07]") And SecondSend.Contains("command !G3=0]") And SecondSend.Contains("command !Fader5]"), SecondSend)
+
             Tool.btnIdentify.PerformClick()
             Assert.True(WaitFor(Function() Tool.btnIdentify.Enabled And Devices.Saw("command !X]")), "Identify")
 
