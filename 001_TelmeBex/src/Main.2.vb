@@ -294,7 +294,8 @@ Partial Public Class Main
     ''' Sends a 20-byte broadcast. Bytes 14 and 15 are the last two MAC bytes of the selected entry
     ''' (its last five characters, e.g. "3A:7F" gives 0x3A, 0x7F), and bytes 16 to 19 are the new
     ''' IPv4 octets. An octet above 255 makes Convert.ToByte throw; an empty or non-numeric part
-    ''' makes Convert.ToInt32 throw.
+    ''' makes Convert.ToInt32 throw. Then nothing is sent, port 30718 is freed and the buttons come
+    ''' back.
     ''' </summary>
     Private Sub btnSetxPicoIP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSetxPicoIP.Click
         pbProgressBar.Value = 0
@@ -325,19 +326,27 @@ Partial Public Class Main
         Dim DeviceListMAC As String = lbQUALALIO.SelectedItem
         DeviceListMAC = Microsoft.VisualBasic.Right(DeviceListMAC, 5)
         SplitMAC = Split(DeviceListMAC, ":")
-        First = Convert.ToInt32(SplitIP(0))
-        Second = Convert.ToInt32(SplitIP(1))
-        Third = Convert.ToInt32(SplitIP(2))
-        Fourth = Convert.ToInt32(SplitIP(3))
-        FirstMAC = Convert.ToInt32(SplitMAC(0), 16)
-        SecondMAC = Convert.ToInt32(SplitMAC(1), 16)
+        Try
+            First = Convert.ToInt32(SplitIP(0))
+            Second = Convert.ToInt32(SplitIP(1))
+            Third = Convert.ToInt32(SplitIP(2))
+            Fourth = Convert.ToInt32(SplitIP(3))
+            FirstMAC = Convert.ToInt32(SplitMAC(0), 16)
+            SecondMAC = Convert.ToInt32(SplitMAC(1), 16)
 
-        FirstNew = Convert.ToByte(First)
-        SecondNew = Convert.ToByte(Second)
-        ThirdNew = Convert.ToByte(Third)
-        FourthNew = Convert.ToByte(Fourth)
-        FirstMACNew = Convert.ToByte(FirstMAC)
-        SecondMACNew = Convert.ToByte(SecondMAC)
+            FirstNew = Convert.ToByte(First)
+            SecondNew = Convert.ToByte(Second)
+            ThirdNew = Convert.ToByte(Third)
+            FourthNew = Convert.ToByte(Fourth)
+            FirstMACNew = Convert.ToByte(FirstMAC)
+            SecondMACNew = Convert.ToByte(SecondMAC)
+        Catch ex As Exception
+            client.Close()
+            ActivateButtons()
+            AppendButtons(btnGetSettings, False)
+            AppendButtons(btnSendSettings, False)
+            Exit Sub
+        End Try
 
         MsgRev(14) = CType(FirstMACNew, Byte)
         MsgRev(15) = CType(SecondMACNew, Byte)

@@ -349,21 +349,30 @@ Partial Public Class Main
         Dim Byte_IP_Server_1, Byte_IP_Server_2, Byte_IP_Server_3, Byte_IP_Server_4, Byte_MAC_1, Byte_MAC_2 As Byte
 
         ' Convert.ToInt32 throws on non-numeric text, and xpicoip(3) throws if the text has fewer
-        ' than four dot-separated parts.
-        IP_Server_1 = Convert.ToInt32(xpicoip(0))
-        IP_Server_2 = Convert.ToInt32(xpicoip(1))
-        IP_Server_3 = Convert.ToInt32(xpicoip(2))
-        IP_Server_4 = Convert.ToInt32(xpicoip(3))
-        MAC_1 = Convert.ToInt32(shownarray(0), 16)
-        MAC_2 = Convert.ToInt32(shownarray(1), 16)
+        ' than four dot-separated parts. Then nothing is sent, the port is closed and the buttons
+        ' come back.
+        Try
+            IP_Server_1 = Convert.ToInt32(xpicoip(0))
+            IP_Server_2 = Convert.ToInt32(xpicoip(1))
+            IP_Server_3 = Convert.ToInt32(xpicoip(2))
+            IP_Server_4 = Convert.ToInt32(xpicoip(3))
+            MAC_1 = Convert.ToInt32(shownarray(0), 16)
+            MAC_2 = Convert.ToInt32(shownarray(1), 16)
 
-        ' Convert.ToByte throws OverflowException for any octet above 255 or below 0.
-        Byte_IP_Server_1 = Convert.ToByte(IP_Server_1)
-        Byte_IP_Server_2 = Convert.ToByte(IP_Server_2)
-        Byte_IP_Server_3 = Convert.ToByte(IP_Server_3)
-        Byte_IP_Server_4 = Convert.ToByte(IP_Server_4)
-        Byte_MAC_1 = Convert.ToByte(MAC_1)
-        Byte_MAC_2 = Convert.ToByte(MAC_2)
+            ' Convert.ToByte throws OverflowException for any octet above 255 or below 0.
+            Byte_IP_Server_1 = Convert.ToByte(IP_Server_1)
+            Byte_IP_Server_2 = Convert.ToByte(IP_Server_2)
+            Byte_IP_Server_3 = Convert.ToByte(IP_Server_3)
+            Byte_IP_Server_4 = Convert.ToByte(IP_Server_4)
+            Byte_MAC_1 = Convert.ToByte(MAC_1)
+            Byte_MAC_2 = Convert.ToByte(MAC_2)
+        Catch ex As Exception
+            client.Close()
+            ActivateButtons()
+            AppendButtons(btnGetSettings, False)
+            AppendButtons(btnSendSettings, False)
+            Exit Sub
+        End Try
 
         b(14) = Byte_MAC_1
         b(15) = Byte_MAC_2

@@ -89,6 +89,10 @@ Public Class ElrinixTests
         Using Devices As New Panels("elrinix@10.77.0.4"), Tool As New Main
             Search(Tool)
             Tool.MSNetworkSetup.PerformClick()
+            ' An octet above 255 sends nothing and leaves the port free for the next try.
+            Tool.mtbIPxPicoNew.Text = "010.077.000.300"
+            Assert.Empty(AnswerMessageBoxes(Sub() Tool.btnSetxPicoIP.PerformClick()))
+            Assert.True(Tool.btnSearchQualalio.Enabled)
             Tool.mtbIPxPicoNew.Text = "010.077.000.009"
             Assert.Empty(AnswerMessageBoxes(Sub() Tool.btnSetxPicoIP.PerformClick()))
             Assert.Equal("10.77.0.9        MAC: 02:00:00:4D:00:04", Tool.lbQUALALIO.Items.Cast(Of String).Single)

@@ -35,6 +35,10 @@ Public Class SearchTests
         Using Devices As New Panels("zenrodex@10.77.0.2"), Tool As New Main
             Tool.Show()
             Search(Tool)
+            ' An octet above 255 sends nothing and leaves the port free for the next try.
+            Tool.mtbIPxPicoNew.Text = "010.077.000.300"
+            Tool.btnSetxPicoIP.PerformClick()
+            Assert.True(Tool.btnSearchQualalio.Enabled)
             Tool.mtbIPxPicoNew.Text = "010.077.000.009"
             Tool.btnSetxPicoIP.PerformClick()
             Assert.Equal("10.77.0.9        MAC: 02:00:00:4D:00:02", Tool.lbQUALALIO.Items.Cast(Of String).Single)
