@@ -464,6 +464,7 @@ Partial Public Class Main
         Dim computerName As String = Dns.GetHostName()
         Dim i As Integer
         Dim k As Integer
+        Dim restarts As Integer
 
         '#####################################################################################
         ' Open Setup Mode
@@ -478,8 +479,9 @@ Partial Public Class Main
 
         If success Then
 
-            ' Polls every 100 ms with no overall limit. After 100 polls (about 10 s) the listener
-            ' is restarted and the count starts again.
+            ' Polls every 100 ms. After 100 polls (about 10 s) the listener is restarted and the
+            ' count starts again. After eight restarts (about 80 s, as long as the progress bar
+            ' runs) the panel is taken as not connecting back, and the connect fails.
             While Not (TcpListener23.Pending())
 
                 Threading.Thread.Sleep(100)
@@ -490,6 +492,11 @@ Partial Public Class Main
                     TcpListener23.Stop()
                     TcpListener23.Start()
                     i = 0
+                    restarts = restarts + 1
+                    If restarts = 8 Then
+                        success = False
+                        GoTo finished
+                    End If
 
                 End If
 
@@ -534,6 +541,11 @@ Partial Public Class Main
 
                     Catch ex As SocketException
 
+                        success = False
+
+                    Catch ex As IOException
+
+                        Connected = False
                         success = False
 
                     Finally
@@ -609,6 +621,11 @@ Partial Public Class Main
                     Catch ex As SocketException
 
                         ActivateButtons()
+                        success = False
+
+                    Catch ex As IOException
+
+                        success = False
 
                     Finally
 
@@ -627,7 +644,7 @@ Partial Public Class Main
         End If
 
 
-
+finished:
         AppendTextBoxes(TextBox2, ConnectZeit.ToString)
         WieLange.Enabled = False
 
@@ -641,9 +658,11 @@ Partial Public Class Main
 
 
         Else
-            ' On failure the connect, search and identify buttons are re-enabled from the worker
+            ' On failure the listener is stopped, so that the next Connect can start one on port
+            ' 10007, and the connect, search and identify buttons are re-enabled from the worker
             ' thread through AppendButtons.
             BWClient.CancelAsync()
+            TcpListener23.Stop()
             clientTCP.Close()
             TimerConnect.Enabled = False
             AppendButtons(btnSearchQualalio, True)

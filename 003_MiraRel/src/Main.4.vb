@@ -504,6 +504,7 @@ Partial Public Class Main
     Private Sub BWConnect_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWConnect.DoWork
         Dim tcpHostname As String
         Dim waittime As Integer
+        Dim restarts As Integer
 
         'Setup
         tcpHostname = Dns.GetHostName()
@@ -517,8 +518,10 @@ Partial Public Class Main
         success = setnewDSPIP()
 
         If success = True Then
-            ' This polls every 100 ms with no overall time limit. After 100 polls (about 10 s) the
-            ' listener is stopped and restarted, and the count starts again.
+            ' This polls every 100 ms. After 100 polls (about 10 s) the listener is stopped and
+            ' restarted, and the count starts again. After eight restarts (about 80 s, as long as
+            ' the progress bar runs) the ELRINIX is taken as not connecting back, and the connect
+            ' fails.
             While TcpListener23.Pending() = False
                 Thread.Sleep(100)
                 waittime = waittime + 1
@@ -526,6 +529,11 @@ Partial Public Class Main
                     TcpListener23.Stop()
                     TcpListener23.Start()
                     waittime = 0
+                    restarts = restarts + 1
+                    If restarts = 8 Then
+                        success = False
+                        GoTo ConnectEnd
+                    End If
                 End If
             End While
             waittime = 0
@@ -574,6 +582,9 @@ Partial Public Class Main
                         success = True
                     Catch ex As SocketException
 
+                        success = False
+                    Catch ex As IOException
+                        Connected = False
                         success = False
                     Finally
 
@@ -633,6 +644,9 @@ Partial Public Class Main
 
                         Catch ex As SocketException
                             ActivateButtons()
+                            success = False
+                        Catch ex As IOException
+                            success = False
                         Finally
 
                         End Try
@@ -645,6 +659,7 @@ Partial Public Class Main
             End If
         End If
 
+ConnectEnd:
         AppendTextBoxes(TextBox2, ConnectZeit.ToString)
         WieLange.Enabled = False
 
@@ -663,6 +678,8 @@ Partial Public Class Main
 
             BWClient.CancelAsync()
 
+            ' The listener is stopped, so that the next Connect can start one on port 10007.
+            TcpListener23.Stop()
             clientTCP.Close()
             ' This runs on the worker thread, so buttons are changed through AppendButtons, which
             ' invokes onto the UI thread.

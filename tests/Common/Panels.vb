@@ -7,6 +7,7 @@ Public Class Panels
 
     Private ReadOnly StandIn As Process
     Public ReadOnly Log As New Text.StringBuilder
+    Private ReadOnly Blocked As New List(Of String)
 
     Public Sub New(ByVal ParamArray Devices() As String)
         For Each Device As String In Devices
@@ -30,6 +31,19 @@ Public Class Panels
         End SyncLock
     End Function
 
+    'The stand-in's last line that tells of a stored Remote IP and Port.
+    Public Function LastStored() As String
+        SyncLock Log
+            Return Log.ToString.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Last(Function(l) l.Contains("stored")).TrimEnd
+        End SyncLock
+    End Function
+
+    'From now until Dispose the panel at the address cannot connect back to the tool (port 10007).
+    Public Sub CannotConnectBack(ByVal Address As String)
+        Blocked.Add(Address)
+        Ip("-n dev rule add from " & Address & " dport 10007 prohibit")
+    End Sub
+
     Public Shared Sub Ip(ByVal Arguments As String)
         Using Tool As Process = Process.Start(New ProcessStartInfo("ip", Arguments) With {.UseShellExecute = False})
             Tool.WaitForExit()
@@ -49,6 +63,9 @@ Public Class Panels
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not StandIn.HasExited Then StandIn.Kill()
         StandIn.WaitForExit()
+        For Each Address As String In Blocked
+            Ip("-n dev rule del from " & Address & " dport 10007 prohibit")
+        Next
         Ip("-n dev addr flush dev vdev")
     End Sub
 

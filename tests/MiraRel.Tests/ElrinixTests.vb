@@ -11,13 +11,20 @@ Public Class ElrinixTests
 
     <Fact>
     Public Sub ConnectGetSendIdentifyFirmwareAndDisconnect()
-        Using Devices As New Panels("elrinix@10.77.0.4"), Tool As New Main
+        Using Devices As New Panels("elrinix@10.77.0.4", "elrinix@10.77.0.5"), Tool As New Main
+            Devices.CannotConnectBack("10.77.0.5")
             Search(Tool)
-            ' A panel in another range is refused, and the panel in range then connects.
+            ' Connecting to a panel that does not connect back fails, a panel in another range is
+            ' refused, and the panel in range then connects.
+            Tool.lbQUALALIO.SelectedIndex = Tool.lbQUALALIO.FindString("10.77.0.5 ")
+            Assert.Equal("Error|OK", AnswerMessageBoxes(Sub()
+                                                         Tool.btnConnect.PerformClick()
+                                                         Assert.True(WaitFor(Function() Tool.ControlBox, 150), "Connect to a panel that does not connect back")
+                                                     End Sub).Single)
             Tool.lbQUALALIO.Items.Add("10.99.0.4        MAC: 02:00:00:63:00:04")
-            Tool.lbQUALALIO.SelectedIndex = 1
+            Tool.lbQUALALIO.SelectedIndex = 2
             Assert.Equal("Wrong IP-range!|OK", AnswerMessageBoxes(Sub() Tool.btnConnect.PerformClick()).Single)
-            Tool.lbQUALALIO.SelectedIndex = 0
+            Tool.lbQUALALIO.SelectedIndex = Tool.lbQUALALIO.FindString("10.77.0.4 ")
             Assert.Empty(AnswerMessageBoxes(Sub()
                                                 Tool.btnConnect.PerformClick()
                                                 Assert.True(WaitFor(Function() Tool.btnDisconnect.Enabled, 60), "Connect")
@@ -64,7 +71,7 @@ Public Class ElrinixTests
             Tool.btnDisconnect.PerformClick()
             Assert.True(WaitFor(Function() Tool.btnConnect.Enabled, 60), "Disconnect")
             Assert.True(Devices.Saw("command &set0:"))
-            Assert.EndsWith("stored Remote IP 10.77.0.50 and Remote Port 10055", Devices.Log.ToString.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Last(Function(l) l.Contains("stored")).TrimEnd)
+            Assert.EndsWith("stored Remote IP 10.77.0.50 and Remote Port 10055", Devices.LastStored)
         End Using
     End Sub
 

@@ -10,9 +10,16 @@ Public Class ConnectedTests
             Tool.Show()
             AnswerMessageBoxes(Sub() Tool.btnSearchQualalio.PerformClick())
 
-            ' A panel in another range is refused, and the panel in range then connects.
+            ' Connecting to an address where no panel answers fails, a panel in another range is
+            ' refused, and the panel in range then connects.
+            Tool.lbQUALALIO.Items.Add("10.77.0.9        MAC: 02:00:00:4D:00:09")
             Tool.lbQUALALIO.Items.Add("10.99.0.2        MAC: 02:00:00:63:00:02")
             Tool.lbQUALALIO.SelectedIndex = 1
+            Assert.Equal("Error|OK", AnswerMessageBoxes(Sub()
+                                                         Tool.btnConnect.PerformClick()
+                                                         Assert.True(WaitFor(Function() Tool.ControlBox, 60), "Connect to no panel")
+                                                     End Sub).Single)
+            Tool.lbQUALALIO.SelectedIndex = 2
             Assert.Equal("Wrong IP-range!|OK", AnswerMessageBoxes(Sub() Tool.btnConnect.PerformClick()).Single)
             Tool.lbQUALALIO.SelectedIndex = 0
             Tool.btnConnect.PerformClick()
