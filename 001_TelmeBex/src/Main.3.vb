@@ -781,7 +781,8 @@ finished:
 
         connect:
         ' After connect, clientTCP was closed, so here the tool waits 1.5 s, restarts the listener
-        ' and waits for the device to connect again. There is no time limit.
+        ' and waits for the device to connect again. After 20 s (as long as the progress bar runs)
+        ' it stops waiting and only points the device back at its DSP address.
         If Not (clientTCP.Connected) Then
             Threading.Thread.Sleep(1500)
             TcpListener23.Start()
@@ -789,6 +790,10 @@ finished:
             While Not (TcpListener23.Pending())
                 Threading.Thread.Sleep(100)
                 j = j + 1
+                If j = 200 Then
+                    TcpListener23.Stop()
+                    GoTo restore
+                End If
             End While
             j = 0
             clientTCP = TcpListener23.AcceptTcpClient()
@@ -850,6 +855,7 @@ finished:
         ' Disconnect from qualalio
         '######################################################################################
 
+restore:
         If IPDSPchanged Then
             IPDSP = IPDSPSetold
         Else

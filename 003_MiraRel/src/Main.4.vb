@@ -778,14 +778,19 @@ ConnectEnd:
 
 RetryClient:
         ' The device may drop the client connection after setup mode opens. It then has to connect
-        ' back to port 10007, so the listener is restarted after a 1.5 s pause. The Pending loop
-        ' has no time limit, because waittime is counted but never checked.
+        ' back to port 10007, so the listener is restarted after a 1.5 s pause. After 20 s of
+        ' waiting (as long as the progress bar runs) the tool stops waiting and only points the
+        ' device back at its DSP address.
         If clientTCP.Connected = False Then
             Thread.Sleep(1500)
             TcpListener23.Start()
             While TcpListener23.Pending() = False
                 Thread.Sleep(100)
                 waittime = waittime + 1
+                If waittime = 200 Then
+                    TcpListener23.Stop()
+                    GoTo RestoreDSP
+                End If
             End While
             waittime = 0
             clientTCP = TcpListener23.AcceptTcpClient
@@ -845,6 +850,7 @@ RetryClient:
         End If
 
         'The original DSP-IP is on the DSP a bit too fast avaible so the Qualalio didn't found the IP of the DSP.
+RestoreDSP:
         If IPDSPchanged = True Then
             IPDSP = IPDSPSetold
         Else

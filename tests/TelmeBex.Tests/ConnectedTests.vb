@@ -63,7 +63,16 @@ Public Class ConnectedTests
             Tool.btnDisconnect.PerformClick()
             Assert.True(WaitFor(Function() Tool.btnConnect.Enabled, 60), "Disconnect")
             Assert.True(Devices.Saw("command &set0:"))
-            Assert.EndsWith("stored Remote IP 10.77.0.50 and Remote Port 10055", Devices.Log.ToString.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Last(Function(l) l.Contains("stored")).TrimEnd)
+            Assert.EndsWith("stored Remote IP 10.77.0.50 and Remote Port 10055", Devices.LastStored)
+
+            ' When the panel does not connect back, Disconnect still points it back at its DSP address.
+            Tool.btnConnect.PerformClick()
+            Assert.True(WaitFor(Function() Tool.btnDisconnect.Enabled, 60), "Connect again")
+            Devices.CannotConnectBack("10.77.0.2")
+            Tool.btnDisconnect.PerformClick()
+            Assert.True(WaitFor(Function() Not Tool.BWDisconnect.IsBusy, 60), "Disconnect without the panel")
+            Assert.True(Tool.btnConnect.Enabled)
+            Assert.EndsWith("stored Remote IP 10.77.0.50 and Remote Port 10055", Devices.LastStored)
         End Using
     End Sub
 
