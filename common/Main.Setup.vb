@@ -295,12 +295,12 @@ Partial Public Class Main
                         Thread.Sleep(500)
                         Reply = Nothing
                         ReceivedChars = sockStream.Read(Buffer, 0, Buffer.Length)
-                        For ReceivedChars = 0 To 99999
+                        For x As Integer = 0 To ReceivedChars - 1
                             ' Bytes 0, 1, 3, 251 and 255 become spaces so the reply can be shown
                             ' and searched as text. The parser strips spaces from each value
                             ' afterwards.
-                            If Buffer(ReceivedChars) = 0 Or Buffer(ReceivedChars) = 1 Or Buffer(ReceivedChars) = 3 Or Buffer(ReceivedChars) = 255 Or Buffer(ReceivedChars) = 251 Then
-                                Buffer(ReceivedChars) = 32
+                            If Buffer(x) = 0 Or Buffer(x) = 1 Or Buffer(x) = 3 Or Buffer(x) = 255 Or Buffer(x) = 251 Then
+                                Buffer(x) = 32
                             End If
 
                         Next

@@ -399,11 +399,11 @@ Partial Public Class Main
                     dataString = Nothing
                     If (myNetworkStream.DataAvailable) Then
                         i = myNetworkStream.Read(myReadBuffer, 0, myReadBuffer.Length)
-                        For i = 0 To 99999
-                            If (myReadBuffer(i) = 0 Or myReadBuffer(i) = 1 Or myReadBuffer(i) = 3 Or myReadBuffer(i) = 255 Or myReadBuffer(i) = 251) Then
-                                myReadBuffer(i) = 32
+                        For x As Integer = 0 To i - 1
+                            If (myReadBuffer(x) = 0 Or myReadBuffer(x) = 1 Or myReadBuffer(x) = 3 Or myReadBuffer(x) = 255 Or myReadBuffer(x) = 251) Then
+                                myReadBuffer(x) = 32
                             End If
-                        Next i
+                        Next x
                         dataString = Encoding.ASCII.GetString(myReadBuffer, 0, i)
                         AppendRichTextBoxes(RichTextBox1, dataString)
                     End If
@@ -528,11 +528,11 @@ Partial Public Class Main
                         data = Nothing
                         If (stream23.DataAvailable) Then
                             i = stream23.Read(bytes, 0, bytes.Length)
-                            For i = 0 To 99999
-                                If (bytes(i) = 0 Or bytes(i) = 1 Or bytes(i) = 3 Or bytes(i) = 255 Or bytes(i) = 251) Then
-                                    bytes(i) = 32
+                            For x As Integer = 0 To i - 1
+                                If (bytes(x) = 0 Or bytes(x) = 1 Or bytes(x) = 3 Or bytes(x) = 255 Or bytes(x) = 251) Then
+                                    bytes(x) = 32
                                 End If
-                            Next i
+                            Next x
                             data = Encoding.ASCII.GetString(bytes, 0, i)
                             AppendRichTextBoxes(RichTextBox1, data)
                         End If
@@ -592,11 +592,11 @@ Partial Public Class Main
                         data = Nothing
                         If (stream23.DataAvailable) Then
                             k = stream23.Read(bytes, 0, bytes.Length)
-                            For k = 0 To 99999
-                                If (bytes(k) = 0 Or bytes(k) = 1 Or bytes(k) = 3 Or bytes(k) = 255 Or bytes(k) = 251) Then
-                                    bytes(k) = 32
+                            For x As Integer = 0 To k - 1
+                                If (bytes(x) = 0 Or bytes(x) = 1 Or bytes(x) = 3 Or bytes(x) = 255 Or bytes(x) = 251) Then
+                                    bytes(x) = 32
                                 End If
-                            Next k
+                            Next x
                         End If
 
                         data = Encoding.ASCII.GetString(bytes, 0, k)
@@ -816,11 +816,11 @@ finished:
                 data = Nothing
                 If (stream23.DataAvailable) Then
                     j = stream23.Read(bytes, 0, bytes.Length)
-                    For j = 0 To 99999
-                        If (bytes(j) = 0 Or bytes(j) = 1 Or bytes(j) = 3 Or bytes(j) = 255 Or bytes(j) = 251) Then
-                            bytes(j) = 32
+                    For x As Integer = 0 To j - 1
+                        If (bytes(x) = 0 Or bytes(x) = 1 Or bytes(x) = 3 Or bytes(x) = 255 Or bytes(x) = 251) Then
+                            bytes(x) = 32
                         End If
-                    Next j
+                    Next x
                     data = System.Text.Encoding.ASCII.GetString(bytes, 0, j)
                     AppendRichTextBoxes(RichTextBox1, data)
                 End If

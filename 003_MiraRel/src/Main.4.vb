@@ -438,13 +438,10 @@ Partial Public Class Main
                     receivedString = Nothing
                     If networkStream2.DataAvailable Then
 
-                        ' bytesReceived is reused as the loop counter. After the For loop it is
-                        ' 100000, so GetString decodes the whole 100000-byte buffer, not just the
-                        ' bytes read. readBuffer must therefore have at least 100000 elements.
                         bytesReceived = networkStream2.Read(readBuffer, 0, readBuffer.Length)
-                        For bytesReceived = 0 To 99999
-                            If readBuffer(bytesReceived) = 0 Or readBuffer(bytesReceived) = 1 Or readBuffer(bytesReceived) = 3 Or readBuffer(bytesReceived) = 255 Or readBuffer(bytesReceived) = 251 Then
-                                readBuffer(bytesReceived) = 32
+                        For x As Integer = 0 To bytesReceived - 1
+                            If readBuffer(x) = 0 Or readBuffer(x) = 1 Or readBuffer(x) = 3 Or readBuffer(x) = 255 Or readBuffer(x) = 251 Then
+                                readBuffer(x) = 32
                             End If
                         Next
 
@@ -566,12 +563,9 @@ Partial Public Class Main
                         If stream23.DataAvailable Then
 
                             bytesReceived = stream23.Read(bytes, 0, bytes.Length)
-                            ' As in SendValue, bytesReceived ends at 100000 after this loop. The
-                            ' shared bytes buffer must hold at least 100000 elements, or indexing
-                            ' and GetString throw.
-                            For bytesReceived = 0 To 99999
-                                If bytes(bytesReceived) = 0 Or bytes(bytesReceived) = 1 Or bytes(bytesReceived) = 3 Or bytes(bytesReceived) = 255 Or bytes(bytesReceived) = 251 Then
-                                    bytes(bytesReceived) = 32
+                            For x As Integer = 0 To bytesReceived - 1
+                                If bytes(x) = 0 Or bytes(x) = 1 Or bytes(x) = 3 Or bytes(x) = 255 Or bytes(x) = 251 Then
+                                    bytes(x) = 32
                                 End If
                             Next
 
@@ -620,9 +614,9 @@ Partial Public Class Main
                                 ' If no data arrived within 500 ms, bytesReceived stays 0 and data
                                 ' becomes "". FWVersionAuswerten then judges an empty string, and
                                 ' the result sets WrongDevice.
-                                For bytesReceived = 0 To 99999
-                                    If bytes(bytesReceived) = 0 Or bytes(bytesReceived) = 1 Or bytes(bytesReceived) = 3 Or bytes(bytesReceived) = 255 Or bytes(bytesReceived) = 251 Then
-                                        bytes(bytesReceived) = 32
+                                For x As Integer = 0 To bytesReceived - 1
+                                    If bytes(x) = 0 Or bytes(x) = 1 Or bytes(x) = 3 Or bytes(x) = 255 Or bytes(x) = 251 Then
+                                        bytes(x) = 32
                                     End If
                                 Next
                             End If
@@ -813,9 +807,9 @@ RetryClient:
                 ' has not arrived yet is not logged.
                 If stream23.DataAvailable Then
                     bytesReceived = stream23.Read(bytes, 0, bytes.Length)
-                    For bytesReceived = 0 To 99999
-                        If bytes(bytesReceived) = 0 Or bytes(bytesReceived) = 1 Or bytes(bytesReceived) = 3 Or bytes(bytesReceived) = 255 Or bytes(bytesReceived) = 251 Then
-                            bytes(bytesReceived) = 32
+                    For x As Integer = 0 To bytesReceived - 1
+                        If bytes(x) = 0 Or bytes(x) = 1 Or bytes(x) = 3 Or bytes(x) = 255 Or bytes(x) = 251 Then
+                            bytes(x) = 32
                         End If
                     Next
                     data = Encoding.ASCII.GetString(bytes, 0, bytesReceived)

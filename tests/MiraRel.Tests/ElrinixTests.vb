@@ -30,6 +30,7 @@ Public Class ElrinixTests
                                                 Assert.True(WaitFor(Function() Tool.btnDisconnect.Enabled, 60), "Connect")
                                             End Sub))
             Assert.True(Devices.Saw("command &set1:") And Devices.Saw("command &|:"))
+            Assert.EndsWith("ELRINIX2Biamp=V1.00", Tool.RichTextBox1.Text)
 
             Tool.btnGetSettings.PerformClick()
             Assert.True(WaitFor(Function() Tool.cbChannel.SelectedIndex = 1 And Not Tool.Timer2.Enabled), "Get Settings")
@@ -63,6 +64,7 @@ Public Class ElrinixTests
 
             Tool.btnIdentify.PerformClick()
             Assert.True(WaitFor(Function() Tool.btnIdentify.Enabled And Devices.Saw("command &X:")), "Identify")
+            Assert.EndsWith("Identify", Tool.RichTextBox1.Text)
 
             Tool.tbFWVersion.Text = ""
             Tool.btnGetFWVersion.PerformClick()

@@ -26,6 +26,7 @@ Public Class ConnectedTests
             Assert.True(WaitFor(Function() Tool.btnDisconnect.Enabled, 60), "Connect")
             Assert.True(Tool.gbQUALALIOSetup.Visible And Tool.gbFWVersion.Visible)
             Assert.True(Devices.Saw("command &set1:") And Devices.Saw("command !|]"))
+            Assert.EndsWith("ZenroDex2Biamp=V1.00", Tool.RichTextBox1.Text)
 
             Tool.btnGetSettings.PerformClick()
             Assert.True(WaitFor(Function() Tool.cbARVIGOmotoNr.SelectedIndex = 2 And Not Tool.Timer2.Enabled), "Get Settings")
