@@ -16,6 +16,7 @@ Partial Public Class Main
         Dim TCPPort As String
         Dim DSPIP(3) As String
         Dim offset As Integer
+        Dim received As Integer
 
         Try
             Connect(IPQualalio, "9999")
@@ -32,7 +33,7 @@ Partial Public Class Main
             Threading.Thread.Sleep(200)
             returndata = ""
             While (tnSocket.Available > 0)
-                tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
+                received = tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
                 For i As Integer = 0 To 10000
                     ' Bytes 0, 1, 3, 255 and 251 become spaces (32) so the reply decodes as
                     ' readable text. 255 and 251 are the Telnet IAC and WILL codes. Only the first
@@ -41,9 +42,9 @@ Partial Public Class Main
                         inStream(i) = 32
                     End If
                 Next i
-                ' Each pass overwrites returndata, so only the last chunk received in this loop is
-                ' parsed below.
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                ' Each pass overwrites returndata with the bytes that this Receive got, so only the
+                ' last chunk received in this loop is parsed below.
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
             AppendRichTextBoxes(RichTextBox1, returndata)
             For iCount As Integer = 1 To 8
@@ -64,13 +65,13 @@ Partial Public Class Main
             Threading.Thread.Sleep(200)
             returndata = ""
             While (tnSocket.Available > 0)
-                tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
+                received = tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
                 For i As Integer = 0 To 10000
                     If (inStream(i) = 0 Or inStream(i) = 1 Or inStream(i) = 3 Or inStream(i) = 255 Or inStream(i) = 251) Then
                         inStream(i) = 32
                     End If
                 Next i
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
             AppendRichTextBoxes(RichTextBox1, returndata)
             ' After each CR the next octet is expected at index 2, three characters long. A reply
@@ -84,13 +85,13 @@ Partial Public Class Main
             Threading.Thread.Sleep(200)
             returndata = ""
             While (tnSocket.Available > 0)
-                tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
+                received = tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
                 For i As Integer = 0 To 10000
                     If (inStream(i) = 0 Or inStream(i) = 1 Or inStream(i) = 3 Or inStream(i) = 255 Or inStream(i) = 251) Then
                         inStream(i) = 32
                     End If
                 Next i
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
             AppendRichTextBoxes(RichTextBox1, returndata)
             DSPIP(2) = returndata.Substring(2, 3)
@@ -102,13 +103,13 @@ Partial Public Class Main
             Threading.Thread.Sleep(200)
             returndata = ""
             While (tnSocket.Available > 0)
-                tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
+                received = tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
                 For i As Integer = 0 To 10000
                     If (inStream(i) = 0 Or inStream(i) = 1 Or inStream(i) = 3 Or inStream(i) = 255 Or inStream(i) = 251) Then
                         inStream(i) = 32
                     End If
                 Next i
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
             AppendRichTextBoxes(RichTextBox1, returndata)
             DSPIP(3) = returndata.Substring(2, 3)
@@ -120,13 +121,13 @@ Partial Public Class Main
             Threading.Thread.Sleep(200)
             returndata = ""
             While (tnSocket.Available > 0)
-                tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
+                received = tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
                 For i As Integer = 0 To 10000
                     If (inStream(i) = 0 Or inStream(i) = 1 Or inStream(i) = 3 Or inStream(i) = 255 Or inStream(i) = 251) Then
                         inStream(i) = 32
                     End If
                 Next i
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
             AppendRichTextBoxes(RichTextBox1, returndata)
             ' The port is read as five characters from index 17. Anything other than "10055" is
@@ -143,13 +144,13 @@ Partial Public Class Main
             Threading.Thread.Sleep(200)
             returndata = ""
             While (tnSocket.Available > 0)
-                tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
+                received = tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
                 For i As Integer = 0 To 10000
                     If (inStream(i) = 0 Or inStream(i) = 1 Or inStream(i) = 3 Or inStream(i) = 255 Or inStream(i) = 251) Then
                         inStream(i) = 32
                     End If
                 Next i
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
             AppendRichTextBoxes(RichTextBox1, returndata)
             '###########################################################
@@ -164,13 +165,13 @@ Partial Public Class Main
             Threading.Thread.Sleep(200)
             returndata = ""
             While (tnSocket.Available > 0)
-                tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
+                received = tnSocket.Receive(inStream, (tnSocket.ReceiveBufferSize), SocketFlags.None)
                 For i As Integer = 0 To 10000
                     If (inStream(i) = 0 Or inStream(i) = 1 Or inStream(i) = 3 Or inStream(i) = 255 Or inStream(i) = 251) Then
                         inStream(i) = 32
                     End If
                 Next i
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
             AppendRichTextBoxes(RichTextBox1, returndata)
             '###########################################################

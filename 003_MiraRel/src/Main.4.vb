@@ -26,6 +26,7 @@ Partial Public Class Main
         Dim i2 As Integer
         Dim i1 As Integer
         Dim j As Integer
+        Dim received As Integer
 
         Try
 
@@ -43,7 +44,7 @@ Partial Public Class Main
             returndata = ""
 
             While tnSocket.Available > 0
-                tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
+                received = tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
                 Dim pos As Integer
                 For pos = 0 To 10000
                     ' Bytes 0, 1, 3, 255 and 251 are turned into spaces before ASCII decoding, so
@@ -54,10 +55,9 @@ Partial Public Class Main
                         inStream(pos) = 32
                     End If
                 Next
-                ' This decodes the whole buffer, so text from an earlier, longer reply remains
-                ' after the new text. Each pass of the While loop replaces returndata, so only the
-                ' last Receive is kept.
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                ' Only the bytes that this Receive got are decoded. Each pass of the While loop
+                ' replaces returndata, so only the last Receive is kept.
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
 
             AppendRichTextBoxes(RichTextBox1, returndata)
@@ -84,14 +84,14 @@ Partial Public Class Main
             returndata = ""
 
             While tnSocket.Available > 0
-                tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
+                received = tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
                 Dim pos As Integer
                 For pos = 0 To 10000
                     If inStream(pos) = 0 Or inStream(pos) = 1 Or inStream(pos) = 3 Or inStream(pos) = 255 Or inStream(pos) = 251 Then
                         inStream(pos) = 32
                     End If
                 Next
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
 
             AppendRichTextBoxes(RichTextBox1, returndata)
@@ -108,14 +108,14 @@ Partial Public Class Main
             returndata = ""
 
             While tnSocket.Available > 0 
-                tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
+                received = tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
                 Dim pos As Integer
                 For pos = 0 To 10000
                     If inStream(pos) = 0 Or inStream(pos) = 1 Or inStream(pos) = 3 Or inStream(pos) = 255 Or inStream(pos) = 251 Then
                         inStream(pos) = 32
                     End If
                 Next
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
 
             AppendRichTextBoxes(RichTextBox1, returndata)
@@ -130,14 +130,14 @@ Partial Public Class Main
             returndata = ""
 
             While tnSocket.Available > 0
-                tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
+                received = tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
                 Dim pos As Integer
                 For pos = 0 To 10000
                     If inStream(pos) = 0 Or inStream(pos) = 1 Or inStream(pos) = 3 Or inStream(pos) = 255 Or inStream(pos) = 251 Then
                         inStream(pos) = 32
                     End If
                 Next
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
 
             AppendRichTextBoxes(RichTextBox1, returndata)
@@ -152,14 +152,14 @@ Partial Public Class Main
             returndata = ""
 
             While tnSocket.Available > 0
-                tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
+                received = tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
                 Dim pos As Integer
                 For pos = 0 To 10000
                     If inStream(pos) = 0 Or inStream(pos) = 1 Or inStream(pos) = 3 Or inStream(pos) = 255 Or inStream(pos) = 251 Then
                         inStream(pos) = 32
                     End If
                 Next
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
 
             AppendRichTextBoxes(RichTextBox1, returndata)
@@ -182,14 +182,14 @@ Partial Public Class Main
             returndata = ""
 
             While tnSocket.Available > 0
-                tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
+                received = tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
                 Dim pos As Integer
                 For pos = 0 To 10000
                     If inStream(pos) = 0 Or inStream(pos) = 1 Or inStream(pos) = 3 Or inStream(pos) = 255 Or inStream(pos) = 251 Then
                         inStream(pos) = 32
                     End If
                 Next
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
 
             AppendRichTextBoxes(RichTextBox1, returndata)
@@ -206,14 +206,14 @@ Partial Public Class Main
             returndata = ""
 
             While tnSocket.Available > 0
-                tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
+                received = tnSocket.Receive(inStream, tnSocket.ReceiveBufferSize, SocketFlags.None)
                 Dim pos As Integer
                 For pos = 0 To 10000
                     If inStream(pos) = 0 Or inStream(pos) = 1 Or inStream(pos) = 3 Or inStream(pos) = 255 Or inStream(pos) = 251 Then
                         inStream(pos) = 32
                     End If
                 Next
-                returndata = System.Text.Encoding.ASCII.GetString(inStream)
+                returndata = System.Text.Encoding.ASCII.GetString(inStream, 0, received)
             End While
 
             AppendRichTextBoxes(RichTextBox1, returndata)
