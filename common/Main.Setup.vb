@@ -321,6 +321,10 @@ Partial Public Class Main
                         BWClient.CancelAsync()
                         ActivateButtons()
                         Return
+                    Catch IOExceptionError As System.IO.IOException
+                        BWClient.CancelAsync()
+                        ActivateButtons()
+                        Return
                     Finally
                         TcpListener23.Stop()
                         BWClient.CancelAsync()

@@ -493,6 +493,10 @@ Partial Public Class Main
                     BWClientSend.CancelAsync()
                     ActivateButtons()
                     Return
+                Catch IOExceptionError As System.IO.IOException
+                    BWClientSend.CancelAsync()
+                    ActivateButtons()
+                    Return
                 Finally
                     TcpListener23.Stop()
                     BWClientSend.CancelAsync()

@@ -416,6 +416,8 @@ Partial Public Class Main
 
                 Catch ex As SocketException
                     Return False
+                Catch ex As IOException
+                    Return False
                 Finally
                     TCPClient.Close()
                 End Try

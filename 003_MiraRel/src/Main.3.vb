@@ -710,6 +710,11 @@ Partial Public Class Main
                     ActivateButtons()
                     Exit Sub
 
+                Catch ioException As System.IO.IOException
+                    BWClientSend.CancelAsync()
+                    ActivateButtons()
+                    Exit Sub
+
                 Finally
                     BWClientSend.CancelAsync()
                     tcpClient.Close()

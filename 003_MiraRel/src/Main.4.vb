@@ -454,6 +454,8 @@ Partial Public Class Main
                 Catch ex As SocketException
 
                     Return False
+                Catch ex As IOException
+                    Return False
                 Finally
                     listenerClient.Close()
                 End Try
