@@ -239,6 +239,7 @@ Partial Public Class Main
             AppendButtons(btnSendSettings, False)
 
         Catch ex As Exception
+            tnSocket.Close()
             ActivateButtons()
             AppendButtons(btnGetSettings, False)
             AppendButtons(btnSendSettings, False)
