@@ -1,18 +1,18 @@
 Public Class Main
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' The path is relative to the current working directory rather than the program's folder,
-        ' so the Resources folder must be found there; a missing file makes Process.Start throw.
-        Process.Start("Resources\ZenroDex\ZenroDex Setup - Norvivex.exe")
+        ' The path is taken from the program's folder, whatever the working directory; a missing
+        ' file makes Process.Start throw.
+        Process.Start(My.Application.Info.DirectoryPath & "\Resources\ZenroDex\ZenroDex Setup - Norvivex.exe")
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Process.Start("Resources\ARVIGOmoto\ARVIGOmoto Setup - Norvivex.exe")
+        Process.Start(My.Application.Info.DirectoryPath & "\Resources\ARVIGOmoto\ARVIGOmoto Setup - Norvivex.exe")
     End Sub
 
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Process.Start("Resources\ELRINIX\ELRINIX Setup - Norvivex.exe")
+        Process.Start(My.Application.Info.DirectoryPath & "\Resources\ELRINIX\ELRINIX Setup - Norvivex.exe")
     End Sub
 
     Private Sub MSAbout_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MSAbout.MouseEnter

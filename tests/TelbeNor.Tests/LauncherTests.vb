@@ -24,9 +24,8 @@ Public Class LauncherTests
     <InlineData("Button4", "ELRINIX")>
     Public Sub EachButtonStartsItsSetup(ByVal ButtonName As String, ByVal Setup As String)
         Dim Program As String = Setup & " Setup - Norvivex.exe"
-        'The README starts the launcher in its own build folder, where the build places the setups.
-        Dim TestFolder As String = Path.GetDirectoryName(GetType(LauncherTests).Assembly.Location)
-        Directory.SetCurrentDirectory(Path.Combine(TestFolder, "../../../../002_TelbeNor/src/bin", Path.GetFileName(TestFolder)))
+        'The build places the setups beside the launcher, which finds them there from any working directory.
+        Directory.SetCurrentDirectory("/")
         Using Launcher As New TelbeNor.Main
             Launcher.Show()
             CType(Launcher.Controls(ButtonName), Button).PerformClick()
