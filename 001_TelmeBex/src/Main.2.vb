@@ -24,7 +24,8 @@ Partial Public Class Main
         For i = 0 To 7
             StringToSearch = "FBM" & (i + 1) & "="
             PositionZeichenKette = InStr(Settings, StringToSearch)
-            FaderMode(i) = Settings.Substring(PositionZeichenKette + 4, 2)
+            ' A missing key (InStr gives 0) keeps the value read before, here and below.
+            If PositionZeichenKette > 0 Then FaderMode(i) = Settings.Substring(PositionZeichenKette + 4, 2)
             FaderMode(i) = Replace(FaderMode(i), " ", "")
             FaderMode(i) = Replace(FaderMode(i), Chr(10), "")
             FaderMode(i) = Replace(FaderMode(i), Chr(13), "")
@@ -34,9 +35,8 @@ Partial Public Class Main
             PositionZeichenKette = InStr(Settings, StringToSearch)
             ' With i limited to 0..7 only the +4 branch runs. The +5 offset fits two-digit keys
             ' such as "G_F10=".
-            If i < 9 Then
-                ' A missing key makes InStr return 0, so the value is read from index 4 of the
-                ' reply instead of raising an error.
+            If PositionZeichenKette = 0 Then
+            ElseIf i < 9 Then
                 FaderGroupNr(i) = Settings.Substring(PositionZeichenKette + 4, 2)
             Else
                 FaderGroupNr(i) = Settings.Substring(PositionZeichenKette + 5, 2)
@@ -48,7 +48,7 @@ Partial Public Class Main
         For i = 0 To 4
             StringToSearch = "B" & (i + 1) & "="
             PositionZeichenKette = InStr(Settings, StringToSearch)
-            Button(i) = Settings.Substring(PositionZeichenKette + 2, 2)
+            If PositionZeichenKette > 0 Then Button(i) = Settings.Substring(PositionZeichenKette + 2, 2)
             Button(i) = Replace(Button(i), " ", "")
             Button(i) = Replace(Button(i), Chr(10), "")
             Button(i) = Replace(Button(i), Chr(13), "")
