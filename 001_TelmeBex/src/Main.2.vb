@@ -359,11 +359,12 @@ Partial Public Class Main
         pbProgressBar.Value = 5
         ' Closed before SearchQualalio, which binds port 30718 again.
         client.Close()
-        ' This blocks the UI thread for 19 × 300 ms after the first 300 ms. The bar ends at 5 + 19
-        ' × 5 = 100 before the search runs again.
+        ' This waits 19 × 300 ms after the first 300 ms, letting the form repaint between the steps.
+        ' The bar ends at 5 + 19 × 5 = 100 before the search runs again.
         For i As Integer = 0 To 18
             Thread.Sleep(300)
             pbProgressBar.Value = pbProgressBar.Value + 5
+            Application.DoEvents()
         Next
         mtbIPxPicoNew.Text = ""
         ActivateButtons()
@@ -553,8 +554,9 @@ Partial Public Class Main
             e.DrawBackground()
 
             If (e.State And DrawItemState.Selected) = DrawItemState.Selected Then
-                Dim myBrush As Brush = New SolidBrush(System.Drawing.Color.FromArgb(0, 97, 125))
-                e.Graphics.FillRectangle(myBrush, e.Bounds)
+                Using myBrush As Brush = New SolidBrush(System.Drawing.Color.FromArgb(0, 97, 125))
+                    e.Graphics.FillRectangle(myBrush, e.Bounds)
+                End Using
             End If
 
             Using brush As SolidBrush = New SolidBrush(e.ForeColor)

@@ -390,11 +390,12 @@ Partial Public Class Main
         ' Closing frees port 30718 before SearchQualalio below binds it again.
         client.Close()
 
-        ' The 300 ms after sending plus 19 × 300 ms here blocks the UI thread for about 6 s. The
-        ' bar goes 5 + 19 × 5 = 100.
+        ' The 300 ms after sending plus 19 × 300 ms here wait about 6 s, letting the form repaint
+        ' between the steps. The bar goes 5 + 19 × 5 = 100.
         For i = 0 To 18
             Thread.Sleep(300)
             pbProgressBar.Value = pbProgressBar.Value + 5
+            Application.DoEvents()
         Next
         mtbIPxPicoNew.Text = ""
         ActivateButtons()
@@ -794,8 +795,9 @@ Partial Public Class Main
             e.DrawBackground()
 
             If (e.State And DrawItemState.Selected) = DrawItemState.Selected Then
-                Dim brush1 As Brush = New SolidBrush(Color.FromArgb(0, 97, 125))
-                e.Graphics.FillRectangle(brush1, e.Bounds)
+                Using brush1 As Brush = New SolidBrush(Color.FromArgb(0, 97, 125))
+                    e.Graphics.FillRectangle(brush1, e.Bounds)
+                End Using
             End If
 
             Using br As New System.Drawing.SolidBrush(e.ForeColor)
