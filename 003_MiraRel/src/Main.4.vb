@@ -15,8 +15,8 @@ Partial Public Class Main
     ''' <summary>
     ''' This walks the telnet menu on port 9999 of IPQualalio. It reads four octets and the TCP port
     ''' from successive screens, closes tnSocket, and fills the text boxes. The text boxes are
-    ''' written only at the end, so any exception leaves them unchanged and just restores the
-    ''' buttons.
+    ''' written only at the end, so any exception leaves them unchanged, closes tnSocket and
+    ''' restores the buttons.
     ''' </summary>
     Sub getDSPIP()
 
