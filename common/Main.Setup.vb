@@ -4,7 +4,7 @@ Imports System.Net.Sockets
 Imports System.Text
 Imports System.Threading
 
-'What the ZenroDex tool (001_TelmeBex) and the ELRINIX tool (003_MiraRel) share: both projects
+'What the ZenroDex tool (TelmeBex) and the ELRINIX tool (MiraRel) share: both projects
 'compile this file into their Main. What differs, the commands and the device names, comes from
 'each part's own fields and handlers.
 Partial Public Class Main

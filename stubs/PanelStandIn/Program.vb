@@ -5,7 +5,7 @@ Imports System.Net.Sockets
 Imports System.Text
 Imports System.Threading
 
-'STAND-IN: the network audio panels (ZenroDex, ELRINIX) that 001_TelmeBex and 003_MiraRel set up,
+'STAND-IN: the network audio panels (ZenroDex, ELRINIX) that TelmeBex and MiraRel set up,
 'written from the tools' own calls. It plays one panel per argument "kind@address" (kind zenrodex or
 'elrinix; the address must already be on this machine) and prints every request and command:
 ' - UDP 30718: answers the search (0,0,0,F6) with 30 bytes, the MAC in bytes 24 to 29; on the set-IP
