@@ -403,16 +403,10 @@ Partial Public Class Main
     ''' </summary>
     Private Function SendValue(ByVal Command As String)
 
-        Dim intValue As Integer = 10007
         Dim readBuffer(99999) As Byte
         Dim receivedString As String = Nothing
         Dim IPQualalioFromTelnet As String
         Dim listenerClient As TcpClient
-        Dim HostName As String
-
-        HostName = Dns.GetHostName()
-
-        Dim hostip As IPAddress = IPAddress.Parse(IP)
 
         ' This restarts the listener in case an earlier address mismatch stopped it.
         TcpListener23.Start()
@@ -502,12 +496,10 @@ Partial Public Class Main
     ''' as a client. Everything after depends on setnewDSPIP succeeding.
     ''' </summary>
     Private Sub BWConnect_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWConnect.DoWork
-        Dim tcpHostname As String
         Dim waittime As Integer
         Dim restarts As Integer
 
         'Setup
-        tcpHostname = Dns.GetHostName()
         ' The panel's DSP address before Connect, which Disconnect points it back at.
         getDSPIP()
         IPDSPSetold = IPDSPSet

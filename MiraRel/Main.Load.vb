@@ -70,10 +70,9 @@ Partial Public Class Main
 
         'Check whether the computer has got more than one Network Adapter
         'Determines which Network device is chosen
-        Dim answer As Integer = CheckNetworkAdapter()
         ' Zero or one adapter needs no choice, so the prompt and refresh button appear only from
         ' two adapters upward.
-        If answer >= 2 Then
+        If CheckNetworkAdapter() >= 2 Then
             btnRefreshNetwork.Visible = True
             Multinetwork = True
             ' The system-modal box blocks until dismissed, so the page switch below happens only

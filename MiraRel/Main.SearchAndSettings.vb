@@ -143,29 +143,21 @@ Partial Public Class Main
 
         'To find out the IP address and port the controller has to send their data
         '----------------------------------------------------------------------------------------------------
-        Dim Ende As Boolean = True
         If Multinetwork = True Then
-            If Ende = True Then
-                ' With several networks, the socket is bound to the chosen local address IP rather
-                ' than to all interfaces.
-                receivePoint = New IPEndPoint(IPAddress.Parse(IP), 30718)
-                client = New UdpClient(receivePoint)
-                Ende = False
-            End If
+            ' With several networks, the socket is bound to the chosen local address IP rather
+            ' than to all interfaces.
+            receivePoint = New IPEndPoint(IPAddress.Parse(IP), 30718)
+            client = New UdpClient(receivePoint)
         Else
-            If Ende = True Then
-                receivePoint = New IPEndPoint(IPAddress.Any, 30718)
-                client = New UdpClient(30718)
-                Ende = False
-            End If
+            receivePoint = New IPEndPoint(IPAddress.Any, 30718)
+            client = New UdpClient(30718)
         End If
 
         'Send request to a broadcast adress. The Qualalio items respond in a UDP (UDP request as a broadcast).
         '----------------------------------------------------------------------------------------------------
         Dim b() As Byte = {0, 0, 0, &HF6}       'PAIRING_MESSAGE 0000;00F6 (=246)
 
-        Dim Laenge As Int32 = b.Length          'Defines length of bytearray b 
-        client.Send(b, Laenge, "255.255.255.255", 30718) 'Sends b as a broadcast(!)
+        client.Send(b, b.Length, "255.255.255.255", 30718) 'Sends b as a broadcast(!)
         ' The wait lets replies queue up, because WaitForPackets sizes its loop from
         ' client.Available at entry.
         Thread.Sleep(250)                       'Wait 250 ms for the answer
@@ -177,7 +169,7 @@ Partial Public Class Main
     Public Sub WaitForPackets()
         Dim FirstMAContPacket As Boolean = False
         Dim shownarray() As String
-        Dim Anzahl, x As Integer
+        Dim Anzahl As Integer
         Dim IP_MAC_Zeile As String = ""
         Dim bytes() As Byte
         Dim i As Integer
@@ -245,13 +237,11 @@ Partial Public Class Main
                 IP_UDP(i) = shownarray(0)
 
                 'Make the string a constant length. If the string would have a unequal length, so could the entire list not line up to each other
-                x = IP_UDP(i).Length
                 ' Every IP is padded to 17 characters so the MAC columns line up. The selection
                 ' handler takes the left 15 characters (the longest IPv4 text) and strips the
                 ' spaces, so it relies on this padding.
-                While x < 17
+                While IP_UDP(i).Length < 17
                     IP_UDP(i) = IP_UDP(i) & " "
-                    x = IP_UDP(i).Length
                 End While
                 'check the quantity of data in the buffer
                 Anzahl = client.Available
@@ -381,8 +371,7 @@ Partial Public Class Main
         b(18) = Byte_IP_Server_3
         b(19) = Byte_IP_Server_4
 
-        Dim Laenge As Int32 = b.Length
-        client.Send(b, Laenge, "255.255.255.255", 30718)
+        client.Send(b, b.Length, "255.255.255.255", 30718)
         Thread.Sleep(300)
 
         pbProgressBar.Value = 5
@@ -465,8 +454,7 @@ Partial Public Class Main
 
         If cbSOMEOmode.Checked = True Then
 
-            Dim Check As Boolean = NummerKontrolle()
-            If Check = True Then
+            If NummerKontrolle() = True Then
                 BWClientSend.RunWorkerAsync()
             Else
                 MsgBox("Two Channels have got the same Parameter Set number or one Parameter Set number is 0! ", MsgBoxStyle.Critical, "Parameter Set error")
@@ -598,17 +586,11 @@ Partial Public Class Main
 
     Private Sub BWClientSend_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWClientSend.DoWork
 
-        Dim _PORT As Integer = 10007  'the port of the server
-
-        Dim bytes(99999) As Byte
         Dim n As Integer
         Dim X_Channel As String = "       "
         Dim tcpClient As TcpClient
         Dim data As String = Nothing
         Dim networkStream As NetworkStream
-        Dim hostName As String = Dns.GetHostName()
-        Dim actualipaddressxPico As System.Net.IPAddress
-        actualipaddressxPico = IPAddress.Parse(IP)
         ' The tool listens and the controller connects in. AcceptTcpClient blocks the worker until
         ' one connection arrives.
         TcpListener23.Start()
@@ -804,7 +786,7 @@ Partial Public Class Main
                 ' Index is -1 (NoMatches) when an empty list is drawn, and there is then no item
                 ' to read.
                 If e.Index <> ListBox.NoMatches Then
-                    e.Graphics.DrawString(Me.lbQUALALIO.GetItemText(lbQUALALIO.Items(e.Index)), e.Font, br, CType(e.Bounds, RectangleF))
+                    e.Graphics.DrawString(Me.lbQUALALIO.GetItemText(lbQUALALIO.Items(e.Index)), e.Font, br, e.Bounds)
                 End If
             End Using
 

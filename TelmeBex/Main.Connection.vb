@@ -360,12 +360,8 @@ Partial Public Class Main
 
     Private Function SendValue(ByVal Command As String)
 
-        Dim PortNR As Integer = 10007
         Dim dataString As String = Nothing
         Dim myReadBuffer(99999) As Byte
-        Dim computerName As String = Dns.GetHostName()
-        Dim myIP As Net.IPAddress
-        myIP = System.Net.IPAddress.Parse(IP)
         ' AcceptTcpClient blocks until the device connects back to port 10007. There is no
         ' timeout.
         TcpListener23.Start()
@@ -465,7 +461,6 @@ Partial Public Class Main
         '#####################################################################################
         ' Variables
         '#####################################################################################
-        Dim computerName As String = Dns.GetHostName()
         Dim i As Integer
         Dim k As Integer
         Dim restarts As Integer

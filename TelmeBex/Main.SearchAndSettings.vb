@@ -161,26 +161,16 @@ Partial Public Class Main
     Sub SearchQualalio()
 
         btnSearchQualalio.Enabled = False
-        Dim Message As Byte()
         Dim MsgRev As Byte() = New Byte(3) {0, 0, 0, 246}
-        ' NewBoot is True on every call, so each search makes a new client. This works only
-        ' because WaitForPackets closes it and frees port 30718.
-        Dim NewBoot As Boolean = True
+        ' Each search makes a new client, which WaitForPackets closes to free port 30718.
         If Multinetwork Then
-            If NewBoot Then
-                receivePoint = New IPEndPoint(Parse(IP), 30718)
-                client = New UdpClient(receivePoint)
-                NewBoot = False
-            End If
+            receivePoint = New IPEndPoint(Parse(IP), 30718)
+            client = New UdpClient(receivePoint)
         Else
-            If NewBoot Then
-                receivePoint = New IPEndPoint(Any, 30718)
-                client = New UdpClient(30718)
-                NewBoot = False
-            End If
+            receivePoint = New IPEndPoint(Any, 30718)
+            client = New UdpClient(30718)
         End If
-        Message = MsgRev
-        client.Send(Message, Message.Length, "255.255.255.255", 30718)
+        client.Send(MsgRev, MsgRev.Length, "255.255.255.255", 30718)
         Thread.Sleep(250)
         Call WaitForPackets()
     End Sub
@@ -239,10 +229,8 @@ Partial Public Class Main
                 IP_UDP(i) = receivePoint.ToString
                 IPSplit = Split(IP_UDP(i), ":")
                 IP_UDP(i) = IPSplit(0)
-                Dim temp As Integer = IP_UDP(i).Length
                 While IP_UDP(i).Length < 17
                     IP_UDP(i) = IP_UDP(i) & " "
-                    temp = IP_UDP(i).Length
                 End While
                 AvailableData = client.Available
                 Skip = True
@@ -348,12 +336,12 @@ Partial Public Class Main
             Exit Sub
         End Try
 
-        MsgRev(14) = CType(FirstMACNew, Byte)
-        MsgRev(15) = CType(SecondMACNew, Byte)
-        MsgRev(16) = CType(FirstNew, Byte)
-        MsgRev(17) = CType(SecondNew, Byte)
-        MsgRev(18) = CType(ThirdNew, Byte)
-        MsgRev(19) = CType(FourthNew, Byte)
+        MsgRev(14) = FirstMACNew
+        MsgRev(15) = SecondMACNew
+        MsgRev(16) = FirstNew
+        MsgRev(17) = SecondNew
+        MsgRev(18) = ThirdNew
+        MsgRev(19) = FourthNew
         client.Send(MsgRev, MsgRev.Length, "255.255.255.255", 30718)
         Thread.Sleep(300)
         pbProgressBar.Value = 5
@@ -432,23 +420,12 @@ Partial Public Class Main
     ''' </summary>
     Private Sub BWClientSend_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWClientSend.DoWork
         Dim Connection As TcpClient
-        Dim Buffer As Byte()
-        Dim HostName As String
-        Dim HostAdress As System.Net.IPAddress
         Dim ClientIP As String
         Dim ClientRemoteEndpoint As String
-        Dim ServerPort As Integer
         Dim i As Integer
         Dim MesgByte() As Byte
         Dim FaderNr As String = "0"
         Dim Message As String
-#Region "Initialisation"
-        ServerPort = 10007
-        ReDim Buffer(99999)
-        ClientIP = Nothing
-        HostName = System.Net.Dns.GetHostName           ''Get host name
-        HostAdress = System.Net.IPAddress.Parse(IP)
-#End Region
         TcpListener23.Start()                   'Initialisiert den Listener
         Connection = TcpListener23.AcceptTcpClient()   'Annehmen von neuem Clienten bei Listener
         Dim sockStream As NetworkStream = Connection.GetStream()   'Datenstream holen

@@ -257,22 +257,16 @@ Partial Public Class Main
         Dim Connection As TcpClient
         Dim ReceivedChars As Integer
         Dim Buffer As Byte()
-        Dim HostName As String
-        Dim HostAdress As System.Net.IPAddress
         Dim Reply As String
         Dim ClientIP As String
         Dim ClientRemoteEndpoint As String
         Dim FoundQualalio As Boolean
         Dim PositionOctet As Integer
-        Dim ServerPort As Integer
         Dim MesgByte() As Byte
 #End Region
 #Region "Initialisation"
-        ServerPort = 10007
         ReDim Buffer(99999)
         Reply = Nothing
-        HostName = System.Net.Dns.GetHostName           ''Get host name
-        HostAdress = System.Net.IPAddress.Parse(IP)
 #End Region
         Do
             TcpListener23.Start()                   'Initialisiert den Listener
