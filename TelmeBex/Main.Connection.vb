@@ -23,9 +23,9 @@ Partial Public Class Main
             SendCr9999()
 
             '###########################################################
-            Command = "1" & Chr(13)
+            Command = "1" & vbCr
             SendBytes = System.Text.Encoding.ASCII.GetBytes(Command)
-            tnSocket.Send(SendBytes, SendBytes.Length, 0)
+            tnSocket.Send(SendBytes, SendBytes.Length, SocketFlags.None)
 
             ' Each reply read has the same shape: wait 200 ms so the device can answer, then drain
             ' whatever is available. If the answer comes later, returndata stays empty, the
@@ -58,9 +58,9 @@ Partial Public Class Main
             ' with short octets are stripped in the loop before IPDSPSet is built.
             DSPIP(0) = returndata.Substring(offset + 20, 3)
             '###########################################################
-            Command = Chr(13)
+            Command = vbCr
             SendBytes = System.Text.Encoding.ASCII.GetBytes(Command)
-            tnSocket.Send(SendBytes, SendBytes.Length, 0)
+            tnSocket.Send(SendBytes, SendBytes.Length, SocketFlags.None)
 
             Threading.Thread.Sleep(200)
             returndata = ""
@@ -78,9 +78,9 @@ Partial Public Class Main
             ' shorter than 5 characters throws here.
             DSPIP(1) = returndata.Substring(2, 3)
             '###########################################################
-            Command = Chr(13)
+            Command = vbCr
             SendBytes = System.Text.Encoding.ASCII.GetBytes(Command)
-            tnSocket.Send(SendBytes, SendBytes.Length, 0)
+            tnSocket.Send(SendBytes, SendBytes.Length, SocketFlags.None)
 
             Threading.Thread.Sleep(200)
             returndata = ""
@@ -96,9 +96,9 @@ Partial Public Class Main
             AppendRichTextBoxes(RichTextBox1, returndata)
             DSPIP(2) = returndata.Substring(2, 3)
             '###########################################################
-            Command = Chr(13)
+            Command = vbCr
             SendBytes = System.Text.Encoding.ASCII.GetBytes(Command)
-            tnSocket.Send(SendBytes, SendBytes.Length, 0)
+            tnSocket.Send(SendBytes, SendBytes.Length, SocketFlags.None)
 
             Threading.Thread.Sleep(200)
             returndata = ""
@@ -114,9 +114,9 @@ Partial Public Class Main
             AppendRichTextBoxes(RichTextBox1, returndata)
             DSPIP(3) = returndata.Substring(2, 3)
             '###########################################################
-            Command = Chr(13)
+            Command = vbCr
             SendBytes = System.Text.Encoding.ASCII.GetBytes(Command)
-            tnSocket.Send(SendBytes, SendBytes.Length, 0)
+            tnSocket.Send(SendBytes, SendBytes.Length, SocketFlags.None)
 
             Threading.Thread.Sleep(200)
             returndata = ""
@@ -137,9 +137,9 @@ Partial Public Class Main
                 TCPPort = "Wrong TCP Port Nr."
             End If
             '###########################################################
-            Command = Chr(13)
+            Command = vbCr
             SendBytes = System.Text.Encoding.ASCII.GetBytes(Command)
-            tnSocket.Send(SendBytes, SendBytes.Length, 0)
+            tnSocket.Send(SendBytes, SendBytes.Length, SocketFlags.None)
 
             Threading.Thread.Sleep(200)
             returndata = ""
@@ -158,9 +158,9 @@ Partial Public Class Main
                 SendCr9999()
             Next
             '###########################################################
-            Command = "8" & Chr(13)
+            Command = "8" & vbCr
             SendBytes = System.Text.Encoding.ASCII.GetBytes(Command)
-            tnSocket.Send(SendBytes, SendBytes.Length, 0)
+            tnSocket.Send(SendBytes, SendBytes.Length, SocketFlags.None)
 
             Threading.Thread.Sleep(200)
             returndata = ""

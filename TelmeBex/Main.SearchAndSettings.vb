@@ -27,8 +27,8 @@ Partial Public Class Main
             ' A missing key (InStr gives 0) keeps the value read before, here and below.
             If PositionZeichenKette > 0 Then FaderMode(i) = Settings.Substring(PositionZeichenKette + 4, 2)
             FaderMode(i) = Replace(FaderMode(i), " ", "")
-            FaderMode(i) = Replace(FaderMode(i), Chr(10), "")
-            FaderMode(i) = Replace(FaderMode(i), Chr(13), "")
+            FaderMode(i) = Replace(FaderMode(i), vbLf, "")
+            FaderMode(i) = Replace(FaderMode(i), vbCr, "")
         Next
         For i = 0 To 7
             StringToSearch = "G_F" & (i + 1) & "="
@@ -42,23 +42,23 @@ Partial Public Class Main
                 FaderGroupNr(i) = Settings.Substring(PositionZeichenKette + 5, 2)
             End If
             FaderGroupNr(i) = Replace(FaderGroupNr(i), " ", "")
-            FaderGroupNr(i) = Replace(FaderGroupNr(i), Chr(10), "")
-            FaderGroupNr(i) = Replace(FaderGroupNr(i), Chr(13), "")
+            FaderGroupNr(i) = Replace(FaderGroupNr(i), vbLf, "")
+            FaderGroupNr(i) = Replace(FaderGroupNr(i), vbCr, "")
         Next
         For i = 0 To 4
             StringToSearch = "B" & (i + 1) & "="
             PositionZeichenKette = InStr(Settings, StringToSearch)
             If PositionZeichenKette > 0 Then Button(i) = Settings.Substring(PositionZeichenKette + 2, 2)
             Button(i) = Replace(Button(i), " ", "")
-            Button(i) = Replace(Button(i), Chr(10), "")
-            Button(i) = Replace(Button(i), Chr(13), "")
+            Button(i) = Replace(Button(i), vbLf, "")
+            Button(i) = Replace(Button(i), vbCr, "")
         Next
 #End Region
         PositionZeichenKette = InStr(Settings, "FB=")
         QUALALIONr = Settings.Substring(PositionZeichenKette + 2, 3)
         QUALALIONr = Replace(QUALALIONr, " ", "")
-        QUALALIONr = Replace(QUALALIONr, Chr(10), "")
-        QUALALIONr = Replace(QUALALIONr, Chr(13), "")
+        QUALALIONr = Replace(QUALALIONr, vbLf, "")
+        QUALALIONr = Replace(QUALALIONr, vbCr, "")
         ' Without "FB=" the text is not taken as a settings reply, and nothing is pushed to the
         ' controls.
         If PositionZeichenKette = 0 Then
@@ -537,7 +537,7 @@ Partial Public Class Main
             End If
 
             Using brush As SolidBrush = New SolidBrush(e.ForeColor)
-                If e.Index <> -1 Then
+                If e.Index <> ListBox.NoMatches Then
                     e.Graphics.DrawString(Me.lbQUALALIO.GetItemText(Me.lbQUALALIO.Items(e.Index)), e.Font, brush, e.Bounds)
                 End If
             End Using

@@ -135,7 +135,7 @@ Partial Public Class Main
             End Using
         End If
         Using brush As SolidBrush = New SolidBrush(e.ForeColor)
-            If e.Index <> -1 Then
+            If e.Index <> ListBox.NoMatches Then
                 e.Graphics.DrawString(Me.lbNetworkAdapter.GetItemText(Me.lbNetworkAdapter.Items(e.Index)), e.Font, brush, e.Bounds)
             End If
         End Using
@@ -175,7 +175,7 @@ Partial Public Class Main
     'menu's answer into returndata and the log.
     Private Sub SendLine9999(ByVal Text As String)
         Dim Received As Integer
-        SendBytes = Encoding.ASCII.GetBytes(Text & Chr(13))
+        SendBytes = Encoding.ASCII.GetBytes(Text & vbCr)
         tnSocket.Send(SendBytes, SendBytes.Length, SocketFlags.None)
         Thread.Sleep(200)
         returndata = ""
