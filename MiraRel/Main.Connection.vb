@@ -302,8 +302,8 @@ Partial Public Class Main
 
     Private Sub btnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnect.Click
         'Network Variables
-        Dim addresslist As IPAddress()
-        Dim dinges As IPAddress
+        Dim AddrList As IPAddress()
+        Dim AddrItem As IPAddress
 
         ControlBox = False
         MSNetworkSetup.Enabled = False
@@ -344,11 +344,11 @@ Partial Public Class Main
 
         Else
             ' If the host has several IPv4 addresses, the last one in the list becomes IP.
-            addresslist = Dns.GetHostEntry(System.Net.Dns.GetHostName()).AddressList
+            AddrList = Dns.GetHostEntry(System.Net.Dns.GetHostName()).AddressList
 
-            For Each dinges In addresslist
-                If dinges.AddressFamily.ToString() = ProtocolFamily.InterNetwork.ToString() Then
-                    IP = dinges.ToString()
+            For Each AddrItem In AddrList
+                If AddrItem.AddressFamily.ToString() = ProtocolFamily.InterNetwork.ToString() Then
+                    IP = AddrItem.ToString()
                 End If
             Next
 

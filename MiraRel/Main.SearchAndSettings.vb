@@ -168,7 +168,7 @@ Partial Public Class Main
 
     Public Sub WaitForPackets()
         Dim FirstMAContPacket As Boolean = False
-        Dim shownarray() As String
+        Dim IPSplit() As String
         Dim Anzahl As Integer
         Dim IP_MAC_Zeile As String = ""
         Dim bytes() As Byte
@@ -233,8 +233,8 @@ Partial Public Class Main
                 'Generate a new string with the IP address of the incoming packet
                 IP_UDP(i) = receivePoint.ToString
                 ' The endpoint text is "address:port"; splitting on ":" keeps the IPv4 address.
-                shownarray = Split(IP_UDP(i), ":")
-                IP_UDP(i) = shownarray(0)
+                IPSplit = Split(IP_UDP(i), ":")
+                IP_UDP(i) = IPSplit(0)
 
                 'Make the string a constant length. If the string would have a unequal length, so could the entire list not line up to each other
                 ' Every IP is padded to 17 characters so the MAC columns line up. The selection
@@ -326,14 +326,14 @@ Partial Public Class Main
         Dim b() As Byte = {&H0, &H0, &H0, &HFC, &H49, &H50, &H2D, &H53, &H45, &H54, &H55, &H50, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
         '----------------------------------------------------------------------------------------------------
         Dim i As Integer
-        Dim shownarray() As String
+        Dim SplitMAC() As String
         Dim xpicoip() As String
         xpicoip = Split(mtbIPxPicoNew.Text, ".")
         ' The list line ends with the MAC, so its right 5 characters are the last two octets, e.g.
         ' "3A:7F". These become bytes 14 and 15 of the request.
         Dim MACEnd As String = CStr(lbQUALALIO.SelectedItem)
         MACEnd = Strings.Right(MACEnd, 5)
-        shownarray = Split(MACEnd, ":")
+        SplitMAC = Split(MACEnd, ":")
 
         Dim IP_Server_1, IP_Server_2, IP_Server_3, IP_Server_4, MAC_1, MAC_2 As Integer
         Dim Byte_IP_Server_1, Byte_IP_Server_2, Byte_IP_Server_3, Byte_IP_Server_4, Byte_MAC_1, Byte_MAC_2 As Byte
@@ -346,8 +346,8 @@ Partial Public Class Main
             IP_Server_2 = Convert.ToInt32(xpicoip(1))
             IP_Server_3 = Convert.ToInt32(xpicoip(2))
             IP_Server_4 = Convert.ToInt32(xpicoip(3))
-            MAC_1 = Convert.ToInt32(shownarray(0), 16)
-            MAC_2 = Convert.ToInt32(shownarray(1), 16)
+            MAC_1 = Convert.ToInt32(SplitMAC(0), 16)
+            MAC_2 = Convert.ToInt32(SplitMAC(1), 16)
 
             ' Convert.ToByte throws OverflowException for any octet above 255 or below 0.
             Byte_IP_Server_1 = Convert.ToByte(IP_Server_1)
@@ -422,17 +422,17 @@ Partial Public Class Main
 
     Private Sub lbQualalio_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbQUALALIO.SelectedIndexChanged
 
-        Dim XPico As String = CStr(lbQUALALIO.SelectedItem)
+        Dim QualalioSelected As String = CStr(lbQUALALIO.SelectedItem)
 
-        If XPico Is Nothing Then
+        If QualalioSelected Is Nothing Then
             Exit Sub
         End If
-        IPQualalio = Strings.Left(XPico, 15)
+        IPQualalio = Strings.Left(QualalioSelected, 15)
         IPQualalio = Replace(IPQualalio, " ", "")
 
         ' IPQualalio is already overwritten (with "" for an empty item) before this check. Only
         ' Connect is guarded by it.
-        If XPico = "" Then
+        If QualalioSelected = "" Then
             Exit Sub
         End If
         btnConnect.Enabled = True
@@ -470,7 +470,7 @@ Partial Public Class Main
 
     Public Function NummerKontrolle() As Boolean
 
-        Dim Variabel_All As Integer
+        Dim ChannelCount As Integer
         Dim ZahlenArray(9) As Integer
         Dim CheckMode As Boolean = True
         Dim CheckNumber As Boolean = True
@@ -480,10 +480,10 @@ Partial Public Class Main
         Next
 
         ' This conversion is outside the Try, so a non-numeric channel count is not caught here.
-        Variabel_All = Int(cbChannel.Text)
+        ChannelCount = Int(cbChannel.Text)
 
         Try
-            Select Case Variabel_All
+            Select Case ChannelCount
                 Case 1
                     ZahlenArray(1) = Int(mtbPara1.Text)
 
@@ -538,9 +538,9 @@ Partial Public Class Main
 
             End Select
 
-            ' Only the used slots 1 to Variabel_All are checked for 0. Slot 0 and the slots above
+            ' Only the used slots 1 to ChannelCount are checked for 0. Slot 0 and the slots above
             ' stay 0 on purpose for the count below.
-            For YY As Integer = 1 To Variabel_All
+            For YY As Integer = 1 To ChannelCount
                 If ZahlenArray(YY) = 0 Then
                     CheckMode = False
                 End If
@@ -548,7 +548,7 @@ Partial Public Class Main
 
             ' All 10 slots are taken, so the distinct set always holds the single 0 plus the
             ' distinct used numbers. With no zeros among the used slots, the count equals
-            ' Variabel_All + 1 only when all are different. For example, 3 channels with 5, 7, 5
+            ' ChannelCount + 1 only when all are different. For example, 3 channels with 5, 7, 5
             ' give {0, 5, 7}, which is 3, not 4, so the check fails.
             Dim arr As ArrayList = New ArrayList()
 
@@ -565,7 +565,7 @@ Partial Public Class Main
             ' values are discarded.
             ReDim ZahlenArray(arr2.Count - 1)
 
-            If ZahlenArray.Length = Variabel_All + 1 Then
+            If ZahlenArray.Length = ChannelCount + 1 Then
                 CheckNumber = True
             Else
                 CheckNumber = False
@@ -599,15 +599,15 @@ Partial Public Class Main
         networkStream = tcpClient.GetStream()
         networkStream.Flush()
         If tcpClient.Connected Then
-            Dim my_string As String = ""
-            my_string = tcpClient.Client.RemoteEndPoint.ToString
+            Dim IPQualalioFromTelnet As String = ""
+            IPQualalioFromTelnet = tcpClient.Client.RemoteEndPoint.ToString
             ' InStr is 1-based, so Substring(0, n - 1) keeps the address without ":port".
-            n = InStr(my_string, ":")
-            my_string = my_string.Substring(0, n - 1)
+            n = InStr(IPQualalioFromTelnet, ":")
+            IPQualalioFromTelnet = IPQualalioFromTelnet.Substring(0, n - 1)
 
             ' Settings go out only when the connecting peer is the controller selected in the
             ' list.
-            If IPQualalio = my_string Then
+            If IPQualalio = IPQualalioFromTelnet Then
                 Try
                     ' Every message is ASCII, so characters outside ASCII in names arrive as "?".
                     ' The messages run in a fixed order: SourceSelectorID, VolumeID, PID, CC,
@@ -704,7 +704,7 @@ Partial Public Class Main
                 End Try
             Else
                 '-----------------------------------------------------------------------------------------
-                MsgBox("The wrong ELRINIX is connected! Please reconfigure the ELRINIX with the IP " & my_string & "! Always click on disconnect before removing the ELRINIX!", MsgBoxStyle.Critical, "Wrong ELRINIX connected!")
+                MsgBox("The wrong ELRINIX is connected! Please reconfigure the ELRINIX with the IP " & IPQualalioFromTelnet & "! Always click on disconnect before removing the ELRINIX!", MsgBoxStyle.Critical, "Wrong ELRINIX connected!")
                 ' The listener is stopped only on this branch; after a successful send it keeps
                 ' running.
                 TcpListener23.Stop()

@@ -29,7 +29,7 @@ Public Class Main
         MSMenu.Renderer = New MyRenderer
     End Sub
 
-    Private Sub MSAbout_Click_1(sender As Object, e As EventArgs) Handles MSAbout.Click
+    Private Sub MSAbout_Click(sender As Object, e As EventArgs) Handles MSAbout.Click
         About.Show()
     End Sub
 End Class

@@ -774,7 +774,7 @@ finished:
         ' Return to commandline-mode
         '######################################################################################
         Dim j As Integer
-        Dim computerName As String
+        Dim correctIP As String
 
         stream23.Flush()
 
@@ -801,12 +801,12 @@ finished:
         End If
 
 
-        computerName = ""
-        computerName = clientTCP.Client.RemoteEndPoint.ToString
-        Dim pos As Integer = InStr(computerName, ":")
-        computerName = computerName.Substring(0, pos - 1)
+        correctIP = ""
+        correctIP = clientTCP.Client.RemoteEndPoint.ToString
+        Dim pos As Integer = InStr(correctIP, ":")
+        correctIP = correctIP.Substring(0, pos - 1)
 
-        If IPQualalio = computerName Then
+        If IPQualalio = correctIP Then
             Try
                 stream23.Flush()
 
@@ -842,7 +842,7 @@ finished:
             End Try
         Else
 
-            MsgBox("The wrong QUALALIO is connected! Please reconfigure the QUALALIO with the IP " & computerName & "! Always click on disconnect before removing the QUALALIO!", MsgBoxStyle.Critical, "Wrong QUALALIO connected!")
+            MsgBox("The wrong QUALALIO is connected! Please reconfigure the QUALALIO with the IP " & correctIP & "! Always click on disconnect before removing the QUALALIO!", MsgBoxStyle.Critical, "Wrong QUALALIO connected!")
             TcpListener23.Stop()
             clientTCP.Close()
 

@@ -433,9 +433,9 @@ Partial Public Class Main
         If Connection.Connected Then            'Nur wenn der Clienten oder irgend wer Verbindung zum Server herstellt!!
             ClientIP = ""
             ClientRemoteEndpoint = Connection.Client.RemoteEndPoint.ToString
-            Dim PositionOctet As Integer
-            PositionOctet = InStr(ClientRemoteEndpoint, ":")
-            ClientIP = ClientRemoteEndpoint.Substring(0, PositionOctet - 1)
+            Dim PositionColon As Integer
+            PositionColon = InStr(ClientRemoteEndpoint, ":")
+            ClientIP = ClientRemoteEndpoint.Substring(0, PositionColon - 1)
             If IPQualalio = ClientIP Then
                 Try
                     For i = 0 To 7

@@ -261,7 +261,7 @@ Partial Public Class Main
         Dim ClientIP As String
         Dim ClientRemoteEndpoint As String
         Dim FoundQualalio As Boolean
-        Dim PositionOctet As Integer
+        Dim PositionColon As Integer
         Dim MesgByte() As Byte
 #End Region
 #Region "Initialisation"
@@ -276,8 +276,8 @@ Partial Public Class Main
             If Connection.Connected Then            'Nur wenn der Clienten oder irgend wer Verbindung zum Server herstellt!!
                 ClientIP = ""
                 ClientRemoteEndpoint = Connection.Client.RemoteEndPoint.ToString
-                PositionOctet = InStr(ClientRemoteEndpoint, ":")
-                ClientIP = ClientRemoteEndpoint.Substring(0, PositionOctet - 1)
+                PositionColon = InStr(ClientRemoteEndpoint, ":")
+                ClientIP = ClientRemoteEndpoint.Substring(0, PositionColon - 1)
                 ' IPQualalio comes from the selected list entry with its padding spaces removed. A
                 ' connection from any other address is rejected below.
                 If IPQualalio = ClientIP Then
