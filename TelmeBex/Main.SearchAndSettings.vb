@@ -439,21 +439,21 @@ Partial Public Class Main
             If IPQualalio = ClientIP Then
                 Try
                     For i = 0 To 7
-                        FaderNr = CStr((i + 1))
+                        FaderNr = CStr(i + 1)
                         Message = "!G" & FaderNr & "=" & FaderMode(i) & "]"
                         MesgByte = Encoding.ASCII.GetBytes(Message)
                         sockStream.Write(MesgByte, 0, MesgByte.Length)
                         Thread.Sleep(300)
                     Next
                     For i = 0 To 7
-                        FaderNr = CStr((i + 1))
+                        FaderNr = CStr(i + 1)
                         Message = "!M" & FaderNr & "=" & FaderGroupNr(i) & "]"
                         MesgByte = Encoding.ASCII.GetBytes(Message)
                         sockStream.Write(MesgByte, 0, MesgByte.Length)
                         Thread.Sleep(300)
                     Next
                     For i = 0 To 4
-                        FaderNr = CStr((i + 1))
+                        FaderNr = CStr(i + 1)
                         Message = "!B" & FaderNr & "=" & Button(i) & "]"
                         MesgByte = Encoding.ASCII.GetBytes(Message)
                         sockStream.Write(MesgByte, 0, MesgByte.Length)
